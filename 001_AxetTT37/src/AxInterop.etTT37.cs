@@ -1,0 +1,1022 @@
+namespace AxetTT37
+{
+    public partial class AxetLine : System.Windows.Forms.AxHost
+    {
+        /// <summary>
+        /// This and the other *LogProperties methods below share one shape. The three strings go to
+        /// the control in the order title, parentProp, indent, and the control's bool comes back
+        /// unchanged. Nothing here checks for null or empty strings, so those cases are left to the
+        /// control.
+        /// </summary>
+        public virtual bool CallMonitorSilenceLogProperties(string title, string parentProp, string indent)
+        {
+            // ocx is assigned only in AttachInterfaces, which swallows its own failure. A null
+            // here therefore covers both a control whose handle is not yet created and one whose
+            // interface cast failed. Every wrapper below repeats this guard, so the failure
+            // surfaces as an InvalidActiveXStateException naming the member rather than as a
+            // NullReferenceException.
+            if (ocx == null)
+            {
+                // The first argument is the member name reported in the exception. Keep it equal
+                // to the method name when copying this block, or the error will point at the wrong
+                // call.
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorSilenceLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            // All three parameters are strings, so a reordering at a call site still compiles; the
+            // order here must match the control's signature.
+            bool ret = ocx.CallMonitorSilenceLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool CallParametersLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallParametersLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool CallRedirectingIDLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallRedirectingIDLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool CallRedirectionIDLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallRedirectionIDLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool CommLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CommLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CommLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool ConferenceLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool ConferenceParametersLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceParametersLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool DeviceLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.DeviceLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool DeviceCapabilitiesLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceCapabilitiesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.DeviceCapabilitiesLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool DeviceMediaModesLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceMediaModesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.DeviceMediaModesLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool ErrorLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ErrorLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool LineLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LineLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.LineLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool PhoneLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PhoneLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.PhoneLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool PopupLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PopupLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.PopupLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool PrivilegeLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.PrivilegeLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool TAPILogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TAPILogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TAPILogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool TerminalLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TerminalLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TerminalLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool TransferLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool TransferParametersLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferParametersLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool WavePlayLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WavePlayLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.WavePlayLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        public virtual bool WaveRecordLogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WaveRecordLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.WaveRecordLogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        /// <summary>
+        /// This takes no arguments, so the device it acts on is state held inside the control
+        /// rather than anything passed from here.
+        /// </summary>
+        public virtual bool DeviceConfigure()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceConfigure", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.DeviceConfigure();
+            return ret;
+        }
+        /// <summary>
+        /// This has no call argument. Which call is answered is decided inside the control, and the
+        /// bool result is returned without interpretation.
+        /// </summary>
+        public virtual bool CallAnswer()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallAnswer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallAnswer();
+            return ret;
+        }
+        /// <summary>
+        /// The number or call being dialed is not passed here, so it has to be set on the control
+        /// before this is invoked.
+        /// </summary>
+        public virtual bool CallDial()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallDial();
+            return ret;
+        }
+        /// <summary>
+        /// The number is handed over as is. An empty or null string is not rejected here, so its
+        /// outcome depends on the control's own handling.
+        /// </summary>
+        public virtual bool CallPark(string sPhoneNumber)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallPark", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallPark( sPhoneNumber);
+            return ret;
+        }
+        /// <summary>
+        /// The number comes first and the group ID second. Both are strings, so swapping them at a
+        /// call site compiles without warning and only fails at run time.
+        /// </summary>
+        public virtual bool CallPickup(string sPhoneNumber, string sGroupID)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallPickup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallPickup( sPhoneNumber,  sGroupID);
+            return ret;
+        }
+        /// <summary>
+        /// The redirect target is passed unchanged, and the control's bool result is the only sign
+        /// of success.
+        /// </summary>
+        public virtual bool CallRedirect(string sPhoneNumber)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallRedirect( sPhoneNumber);
+            return ret;
+        }
+        /// <summary>
+        /// This takes a number just as CallPark does. The two are separate members on the control,
+        /// so parking and unparking can fail independently.
+        /// </summary>
+        public virtual bool CallUnpark(string sPhoneNumber)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallUnpark", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallUnpark( sPhoneNumber);
+            return ret;
+        }
+        /// <summary>
+        /// The conference members take no arguments and act on conference state kept in the
+        /// control. The order in which they may be called is enforced there, not in this wrapper.
+        /// </summary>
+        public virtual bool ConferenceDial()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceDial();
+            return ret;
+        }
+        /// <summary>
+        /// No call handles are exchanged here; which calls swap between held and active is tracked
+        /// by the control.
+        /// </summary>
+        public virtual bool ConferenceSwapHold()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceSwapHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceSwapHold();
+            return ret;
+        }
+        /// <summary>
+        /// Which call joins the conference is not passed from here, so the control must already
+        /// hold it.
+        /// </summary>
+        public virtual bool ConferenceAddCall()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceAddCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceAddCall();
+            return ret;
+        }
+        /// <summary>
+        /// Removal acts on a call chosen inside the control, with the same no-argument shape as
+        /// ConferenceAddCall.
+        /// </summary>
+        public virtual bool ConferenceRemoveCall()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceRemoveCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.ConferenceRemoveCall();
+            return ret;
+        }
+        /// <summary>
+        /// The transfer members mirror the conference ones. They take no arguments and depend on
+        /// transfer state kept in the control.
+        /// </summary>
+        public virtual bool TransferDial()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferDial();
+            return ret;
+        }
+        public virtual bool TransferSwapHold()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferSwapHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferSwapHold();
+            return ret;
+        }
+        /// <summary>
+        /// Completion relies on the consultation state built up by the earlier transfer calls on
+        /// the same control instance.
+        /// </summary>
+        public virtual bool TransferComplete()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferComplete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferComplete();
+            return ret;
+        }
+        /// <summary>
+        /// This has the same no-argument shape as TransferComplete. Whether the transfer ends as a
+        /// three-way call is decided by which member is invoked, not by a flag.
+        /// </summary>
+        public virtual bool TransferThreeWay()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferThreeWay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.TransferThreeWay();
+            return ret;
+        }
+        /// <summary>
+        /// The application string is passed through unchanged, and the control's bool reports the
+        /// result.
+        /// </summary>
+        public virtual bool CallHandOff(string sApplication)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHandOff", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.CallHandOff( sApplication);
+            return ret;
+        }
+        /// <summary>
+        /// This is the general form of the *LogProperties family above. It takes the same three
+        /// strings in the same order and returns the control's bool unchanged.
+        /// </summary>
+        public virtual bool LogProperties(string title, string parentProp, string indent)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.LogProperties( title,  parentProp,  indent);
+            return ret;
+        }
+        /// <summary>
+        /// No location value is passed; whatever the control applies comes from its own state.
+        /// </summary>
+        public virtual bool SetLocation()
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLocation", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            bool ret = ocx.SetLocation();
+            return ret;
+        }
+        /// <summary>
+        /// Unlike most wrappers this returns an int, not a bool, and the value is passed back
+        /// without interpretation. addressID and callHandle are both ints, so swapping them
+        /// compiles but targets the wrong address or call.
+        /// </summary>
+        public virtual int DevSpecificString(int addressID, int callHandle, string sParams)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DevSpecificString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            int ret = ocx.DevSpecificString( addressID,  callHandle,  sParams);
+            return ret;
+        }
+        /// <summary>
+        /// This returns the control's int unchanged. feature is forwarded as given, with no range
+        /// check on this side.
+        /// </summary>
+        public virtual int DevSpecificFeatureString(int feature, string sParams)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DevSpecificFeatureString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            int ret = ocx.DevSpecificFeatureString( feature,  sParams);
+            return ret;
+        }
+        /// <summary>
+        /// There is no return value. The only effect is whatever the control does with lSetError,
+        /// which is passed through unchanged.
+        /// </summary>
+        public virtual void FillErrorStrings(int lSetError)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FillErrorStrings", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            ocx.FillErrorStrings( lSetError);
+            return;
+        }
+        /// <summary>
+        /// The String* converters below each take a raw telephony code and return the control's
+        /// text for it. Values outside the expected set are not filtered here, so their text, or
+        /// lack of it, comes from the control.
+        /// </summary>
+        public virtual string StringLINEERR(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEERR", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEERR( iValue);
+            return ret;
+        }
+        public virtual string StringLINEBEARERMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEBEARERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEBEARERMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINETONEMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETONEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINETONEMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINEADDRCAP(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRCAP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEADDRCAP( iValue);
+            return ret;
+        }
+        public virtual string StringLINECALLPARTYID(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLPARTYID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLPARTYID( iValue);
+            return ret;
+        }
+        public virtual string StringLINECALLINFOSTATE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLINFOSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLINFOSTATE( iValue);
+            return ret;
+        }
+        public virtual string StringLINECALLSTATE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLSTATE( iValue);
+            return ret;
+        }
+        /// <summary>
+        /// The state comes first and the mode value second. Both are ints, so a swapped call still
+        /// compiles. The state is needed because, in TAPI, the mode bits reported for a call state
+        /// are read according to which state they belong to.
+        /// </summary>
+        public virtual string StringLINECALLSTATEMODE(int iState, int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLSTATEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLSTATEMODE( iState,  iValue);
+            return ret;
+        }
+        public virtual string StringLINEBUSYMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEBUSYMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEBUSYMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINEDIALTONEMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDIALTONEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEDIALTONEMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINEDISCONNECTMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDISCONNECTMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEDISCONNECTMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINESPECIALINFO(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINESPECIALINFO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINESPECIALINFO( iValue);
+            return ret;
+        }
+        public virtual string StringLINECALLORIGIN(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLORIGIN", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLORIGIN( iValue);
+            return ret;
+        }
+        public virtual string StringLINECALLREASON(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLREASON", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECALLREASON( iValue);
+            return ret;
+        }
+        /// <summary>
+        /// The media mode value is forwarded as one int. If several mode bits are set together, how
+        /// they are joined into text is left to the control.
+        /// </summary>
+        public virtual string StringLINEMEDIAMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEMEDIAMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEMEDIAMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINETERMDEV(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMDEV", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINETERMDEV( iValue);
+            return ret;
+        }
+        public virtual string StringLINETERMMODE(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINETERMMODE( iValue);
+            return ret;
+        }
+        public virtual string StringLINETERMSHARING(int iValue)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMSHARING", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINETERMSHARING( iValue);
+            return ret;
+        }
+        /// <summary>
+        /// From here on the parameter is named param1 rather than iValue. The behaviour is the same
+        /// single-int pass-through.
+        /// </summary>
+        public virtual string StringLINEADDRESSSTATE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRESSSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEADDRESSSTATE( param1);
+            return ret;
+        }
+        public virtual string StringLINEREMOVEFROMCONF(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEREMOVEFROMCONF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEREMOVEFROMCONF( param1);
+            return ret;
+        }
+        public virtual string StringLINETRANSFERMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETRANSFERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINETRANSFERMODE( param1);
+            return ret;
+        }
+        public virtual string StringLINEPARKMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEPARKMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEPARKMODE( param1);
+            return ret;
+        }
+        public virtual string StringLINEFORWARDMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFORWARDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEFORWARDMODE( param1);
+            return ret;
+        }
+        public virtual string StringLINEADDRFEATURE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEADDRFEATURE( param1);
+            return ret;
+        }
+        public virtual string StringLINEANSWERMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEANSWERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEANSWERMODE( param1);
+            return ret;
+        }
+        public virtual string StringLINECONNECTEDMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECONNECTEDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINECONNECTEDMODE( param1);
+            return ret;
+        }
+        public virtual string StringLINEOFFERINGMODE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEOFFERINGMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEOFFERINGMODE( param1);
+            return ret;
+        }
+        /// <summary>
+        /// Device capability flags are forwarded as one int, just like the other converters; no
+        /// splitting into single flags happens here.
+        /// </summary>
+        public virtual string StringLINEDEVCAPFLAGS(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVCAPFLAGS", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEDEVCAPFLAGS( param1);
+            return ret;
+        }
+        public virtual string StringLINEDEVSTATE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEDEVSTATE( param1);
+            return ret;
+        }
+        public virtual string StringLINEFEATURE(int param1)
+        {
+            if (ocx == null)
+            {
+                throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+            }
+            string ret = ocx.StringLINEFEATURE( param1);
+            return ret;
+        }
+
+        /// <summary>
+        /// The multicaster has to exist before the cookie, because the cookie registers it with the
+        /// control's connection point for IetLineEvents. The multicaster is given this host, which
+        /// is how incoming events can reach the RaiseOn methods below.
+        /// </summary>
+        protected override void CreateSink()
+        {
+            // Any failure here is swallowed. The control then still answers method calls but
+            // raises no events, and cookie may stay unassigned.
+            try
+            {
+                eventMulticaster = new AxetLineEventMulticaster(this);
+                // The cookie must be kept, because DetachSink needs it to break this connection;
+                // dropping it would leave the control with no way to be disconnected from here.
+                cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(ocx, eventMulticaster, typeof(etTT37.IetLineEvents));
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        /// <summary>
+        /// This undoes the connection made in CreateSink.
+        /// </summary>
+        protected override void DetachSink()
+        {
+            // The catch also covers the case where CreateSink never assigned cookie. Teardown
+            // therefore does not throw even when event hookup failed earlier.
+            try
+            {
+                cookie.Disconnect();
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        /// <summary>
+        /// This must succeed before any wrapper above can work. If GetOcx does not return an
+        /// IetLine, the cast throws, the exception is swallowed, and ocx stays null. The failure
+        /// then only shows up later, as InvalidActiveXStateException from the first wrapper called.
+        /// </summary>
+        protected override void AttachInterfaces()
+        {
+            try
+            {
+                ocx = (etTT37.IetLine)GetOcx();
+            }
+            catch (System.Exception)
+            {
+            }
+        }
+
+        /// <summary>
+        /// Each RaiseOn method passes sender and the event args on unchanged. The null test skips
+        /// the call when nothing is stored, so an event that arrives with no listener attached is
+        /// dropped instead of throwing.
+        /// </summary>
+        internal void RaiseOnOnAddressForward(object sender, IetLineEvents_OnAddressForwardEvent e)
+        {
+            if (this.a != null)
+            {
+                this.a(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnAddressState(object sender, IetLineEvents_OnAddressStateEvent e)
+        {
+            if (this.b != null)
+            {
+                this.b(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnBusy(object sender, IetLineEvents_OnBusyEvent e)
+        {
+            if (this.c != null)
+            {
+                this.c(sender, e);
+            }
+        }
+
+        /// <summary>
+        /// Same forwarding as above. The event args object is the one built for this event and is
+        /// not copied or altered here.
+        /// </summary>
+        internal void RaiseOnOnCallBegin(object sender, IetLineEvents_OnCallBeginEvent e)
+        {
+            if (this.d != null)
+            {
+                this.d(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCalledID(object sender, IetLineEvents_OnCalledIDEvent e)
+        {
+            if (this.f != null)
+            {
+                this.f(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCallEnd(object sender, IetLineEvents_OnCallEndEvent e)
+        {
+            if (this.g != null)
+            {
+                this.g(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCallerID(object sender, IetLineEvents_OnCallerIDEvent e)
+        {
+            if (this.h != null)
+            {
+                this.h(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCallInfo(object sender, IetLineEvents_OnCallInfoEvent e)
+        {
+            if (this.i != null)
+            {
+                this.i(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCallMediaModeChange(object sender, IetLineEvents_OnCallMediaModeChangeEvent e)
+        {
+            if (this.j != null)
+            {
+                this.j(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnCallOwnerChange(object sender, IetLineEvents_OnCallOwnerChangeEvent e)
+        {
+            if (this.k != null)
+            {
+                this.k(sender, e);
+            }
+        }
+
+        /// <summary>
+        /// Call state changes use the same shape. A listener that needs readable text can pass the
+        /// values it receives to StringLINECALLSTATE and StringLINECALLSTATEMODE.
+        /// </summary>
+        internal void RaiseOnOnCallState(object sender, IetLineEvents_OnCallStateEvent e)
+        {
+            if (this.l != null)
+            {
+                this.l(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnConferenced(object sender, IetLineEvents_OnConferencedEvent e)
+        {
+            if (this.m != null)
+            {
+                this.m(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnConnected(object sender, IetLineEvents_OnConnectedEvent e)
+        {
+            if (this.n != null)
+            {
+                this.n(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnConnectedID(object sender, IetLineEvents_OnConnectedIDEvent e)
+        {
+            if (this.o != null)
+            {
+                this.o(sender, e);
+            }
+        }
+
+        /// <summary>
+        /// Device-specific events are forwarded without interpretation, in keeping with
+        /// DevSpecificString returning the control's raw int.
+        /// </summary>
+        internal void RaiseOnOnDevSpecific(object sender, IetLineEvents_OnDevSpecificEvent e)
+        {
+            if (this.p != null)
+            {
+                this.p(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDevSpecificFeature(object sender, IetLineEvents_OnDevSpecificFeatureEvent e)
+        {
+            if (this.q != null)
+            {
+                this.q(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDialing(object sender, IetLineEvents_OnDialingEvent e)
+        {
+            if (this.r != null)
+            {
+                this.r(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDialtone(object sender, IetLineEvents_OnDialtoneEvent e)
+        {
+            if (this.s != null)
+            {
+                this.s(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDigitReceived(object sender, IetLineEvents_OnDigitReceivedEvent e)
+        {
+            if (this.t != null)
+            {
+                this.t(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDigitsGathered(object sender, IetLineEvents_OnDigitsGatheredEvent e)
+        {
+            if (this.u != null)
+            {
+                this.u(sender, e);
+            }
+        }
+
+        internal void RaiseOnOnDigitsSent(object sender, IetLineEvents_OnDigitsSentEvent e)
+        {
+            if (this.v != null)
+            {
+                this.v(sender, e);
+            }
+        }
+
+        /// <summary>
+        /// Disconnect events follow the same rule. With no listener attached, the event is dropped
+        /// silently and nothing else in this class records it.
+        /// </summary>
+        internal void RaiseOnOnDisconnected(object sender, IetLineEvents_OnDisconnectedEvent e)
+        {
+            if (this.w != null)
+            {
+                this.w(sender, e);
+            }
+        }
+    }
+}

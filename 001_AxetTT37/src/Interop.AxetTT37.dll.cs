@@ -1,0 +1,441 @@
+namespace AxetTT37 {
+    using System;
+    using System.Drawing.Design;
+    using System.Windows.Forms.Design;
+    using System.Windows.Forms;
+
+    
+    /// <summary>
+    /// This class hosts the ActiveX control.  It is a wrapper for the ActiveX
+    /// control methods and properties.
+    /// </summary>
+    public partial class AxetLine : System.Windows.Forms.AxHost {
+        
+        /// <summary>
+        /// The accessor only combines the handler into a delegate field of this class. Adding the
+        /// same handler twice makes it run twice, and removing it once leaves one copy. The other
+        /// events below follow the same rule.
+        /// </summary>
+        public event AxetTT37.IetLineEvents_OnLineStateEventHandler OnLineState {
+			add { this.ab += value; }
+			remove { this.ab -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnProceedingEventHandler OnProceeding {
+			add { this.ac += value; }
+			remove { this.ac -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnToneSentEventHandler OnToneSent {
+			add { this.ad += value; }
+			remove { this.ad -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnIdleEventHandler OnIdle {
+			add { this.ae += value; }
+			remove { this.ae -= value; }
+		}
+
+		/// <summary>
+		/// OnMessageOff and OnMessageOn use plain EventHandler, so their handlers get only the
+		/// sender and an EventArgs with no call data.
+		/// </summary>
+		public event System.EventHandler OnMessageOff {
+			add { this.af += value; }
+			remove { this.af -= value; }
+		}
+
+		public event System.EventHandler OnMessageOn {
+			add { this.ag += value; }
+			remove { this.ag -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnOfferingEventHandler OnOffering {
+			add { this.ah += value; }
+			remove { this.ah -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnRedirectingIDEventHandler OnRedirectingID {
+			add { this.ai += value; }
+			remove { this.ai -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnRedirectionIDEventHandler OnRedirectionID {
+			add { this.aj += value; }
+			remove { this.aj -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnRingEventHandler OnRing {
+			add { this.ak += value; }
+			remove { this.ak -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnRingBackEventHandler OnRingBack {
+			add { this.al += value; }
+			remove { this.al -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnSilenceEventHandler OnSilence {
+			add { this.am += value; }
+			remove { this.am -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnSpecialInfoEventHandler OnSpecialInfo {
+			add { this.an += value; }
+			remove { this.an -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnTAPIMessageEventHandler OnTAPIMessage {
+			add { this.ao += value; }
+			remove { this.ao -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnTAPIReplyEventHandler OnTAPIReply {
+			add { this.ap += value; }
+			remove { this.ap -= value; }
+		}
+
+		public event AxetTT37.IetLineEvents_OnLogEventHandler OnLog {
+			add { this.aq += value; }
+			remove { this.aq -= value; }
+		}
+
+		/// <summary>
+		/// Each method is virtual, so a subclass can replace it. An override that does not call the
+		/// base method also loses the null check on ocx.
+		/// </summary>
+		public virtual void DesignerUpdate() {
+			// This check must stay ahead of the call. When ocx is null, it raises
+			// InvalidActiveXStateException with the method name and MethodInvoke instead of a
+			// NullReferenceException. Every method below repeats this pattern.
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DesignerUpdate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			this.ocx.DesignerUpdate();
+		}
+		
+		public virtual int DrawTextBiDiModeFlagsReadingOnly() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawTextBiDiModeFlagsReadingOnly", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			// retVal is kept in a local only to return it. Reading it and returning it act as one
+			// step with no other work between them.
+			int retVal =  this.ocx.DrawTextBiDiModeFlagsReadingOnly();
+			return retVal;
+		}
+		
+		public virtual void InitiateAction() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("InitiateAction", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			this.ocx.InitiateAction();
+		}
+		
+		public virtual bool IsRightToLeft() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsRightToLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.IsRightToLeft();
+			return retVal;
+		}
+		
+		public virtual bool UseRightToLeftReading() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftReading", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.UseRightToLeftReading();
+			return retVal;
+		}
+		
+		public virtual bool UseRightToLeftScrollBar() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftScrollBar", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.UseRightToLeftScrollBar();
+			return retVal;
+		}
+		
+		/// <summary>
+		/// The wrapper does no mapping of its own. The text returned for iValue comes wholly from
+		/// the control, and any value, including zero, is passed on.
+		/// </summary>
+		public virtual string StringLINECALLFEATURES(int iValue) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLFEATURES", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			string retVal =  this.ocx.StringLINECALLFEATURES(iValue);
+			return retVal;
+		}
+		
+		/// <summary>
+		/// Works like StringLINECALLFEATURES. iValue is passed unchanged and the string comes from
+		/// the control.
+		/// </summary>
+		public virtual string StringLINECALLFEATURES2(int iValue) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLFEATURES2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			string retVal =  this.ocx.StringLINECALLFEATURES2(iValue);
+			return retVal;
+		}
+		
+		/// <summary>
+		/// iControlType, sBitMap and sControlName reach the control exactly as given. The wrapper
+		/// does no check for null or empty names.
+		/// </summary>
+		public virtual void InitCtrl(int iControlType, string sBitMap, string sControlName) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("InitCtrl", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			this.ocx.InitCtrl(iControlType, sBitMap, sControlName);
+		}
+		
+		/// <summary>
+		/// The result comes straight from the control. A false return is handed back as it is and
+		/// never becomes an exception, so callers must check it. The same holds for every bool
+		/// method below.
+		/// </summary>
+		public virtual bool CallHangup() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHangup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallHangup();
+			return retVal;
+		}
+		
+		public virtual bool CallHold() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallHold();
+			return retVal;
+		}
+		
+		/// <summary>
+		/// sDigits and dwDuration go to the control unchanged. This wrapper does no check for a
+		/// null or empty string or a zero or negative duration, so those cases are left to the
+		/// control.
+		/// </summary>
+		public virtual bool CallSendDigits(string sDigits, int dwDuration) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendDigits", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallSendDigits(sDigits, dwDuration);
+			return retVal;
+		}
+		
+		/// <summary>
+		/// Takes the same arguments as CallSendDigits and passes them through unchanged, with no
+		/// check for null, empty or negative input.
+		/// </summary>
+		public virtual bool CallSendPulseDigits(string sDigits, int dwDuration) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendPulseDigits", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallSendPulseDigits(sDigits, dwDuration);
+			return retVal;
+		}
+		
+		/// <summary>
+		/// iTone and dwDuration are forwarded as given, with no range check in the wrapper.
+		/// </summary>
+		public virtual bool CallSendTone(int iTone, int dwDuration) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendTone", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallSendTone(iTone, dwDuration);
+			return retVal;
+		}
+		
+		public virtual bool CallTransfer() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallTransfer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallTransfer();
+			return retVal;
+		}
+		
+		public virtual bool CallUnhold() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallUnhold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallUnhold();
+			return retVal;
+		}
+		
+		/// <summary>
+		/// Only the control's success flag comes back. This method returns no call data to the
+		/// caller.
+		/// </summary>
+		public virtual bool CallGetInfo() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallGetInfo", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallGetInfo();
+			return retVal;
+		}
+		
+		/// <summary>
+		/// The time flag and newStr are passed straight through. Any effect of the flag on the log
+		/// entry is decided by the control.
+		/// </summary>
+		public virtual bool TeleScopeLogAdd(bool time, string newStr) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogAdd(time, newStr);
+			return retVal;
+		}
+		
+		public virtual bool TeleScopeLogClear() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogClear", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogClear();
+			return retVal;
+		}
+		
+		public virtual bool TeleScopeLogCopy() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogCopy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogCopy();
+			return retVal;
+		}
+		
+		public virtual bool TeleScopeLogPrint() {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogPrint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogPrint();
+			return retVal;
+		}
+		
+		/// <summary>
+		/// newStr is forwarded unchanged, with no null or empty check here.
+		/// </summary>
+		public virtual bool TeleScopeLogUpdate(string newStr) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogUpdate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogUpdate(newStr);
+			return retVal;
+		}
+		
+		/// <summary>
+		/// title, parentProp and indent are forwarded unchanged. Every ...LogProperties method
+		/// below takes the same three strings and treats them the same way.
+		/// </summary>
+		public virtual bool TeleScopeLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool TeleScopeLogLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.TeleScopeLogLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool AboutLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AboutLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.AboutLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool AddressLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.AddressLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool AddressCapabilitiesLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressCapabilitiesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.AddressCapabilitiesLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool AddressForwardLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressForwardLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.AddressForwardLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool AddressForwardParametersLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressForwardParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.AddressForwardParametersLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallCalledIDLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallCalledIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallCalledIDLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallCallerIDLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallCallerIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallCallerIDLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallConnectedIDLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallConnectedIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallConnectedIDLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallGatherDigitsLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallGatherDigitsLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallGatherDigitsLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallMonitorDigitsLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorDigitsLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallMonitorDigitsLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+		
+		public virtual bool CallMonitorMediaModesLogProperties(string title, string parentProp, string indent) {
+			if ((this.ocx == null)) {
+				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			}
+			bool retVal =  this.ocx.CallMonitorMediaModesLogProperties(title, parentProp, indent);
+			return retVal;
+		}
+    }
+}
