@@ -14,13 +14,13 @@ Public Class clsPreisfindung
             _daSysParaFestpreisliste, _
             _daSysParaKundenZusatzRabatt As System.Data.OleDb.OleDbCommand
 
-    Private _Artikel As System.Data.DataTable = New System.Data.DataTable("Artikel"), _
-            _ArtikelSonderpreis As System.Data.DataTable = New System.Data.DataTable("ArtikelSonderpreis"), _
-            _Kunden As System.Data.DataTable = New System.Data.DataTable("Kunden"), _
-            _Kundenpreise As System.Data.DataTable = New System.Data.DataTable("KundenPreise"), _
-            _Kundenpreisliste As System.Data.DataTable = New System.Data.DataTable("Kundenpreisliste"), _
-            _Kundenpreisgruppe As System.Data.DataTable = New System.Data.DataTable("Kundenpreisgruppe"), _
-            _Kundenwarengruppenpreis As System.Data.DataTable = New System.Data.DataTable("Kundenwarengruppenpreis")
+    Private _Artikel As clsTabelle = New clsTabelle("Artikel"), _
+            _ArtikelSonderpreis As clsTabelle = New clsTabelle("ArtikelSonderpreis"), _
+            _Kunden As clsTabelle = New clsTabelle("Kunden"), _
+            _Kundenpreise As clsTabelle = New clsTabelle("KundenPreise"), _
+            _Kundenpreisliste As clsTabelle = New clsTabelle("Kundenpreisliste"), _
+            _Kundenpreisgruppe As clsTabelle = New clsTabelle("Kundenpreisgruppe"), _
+            _Kundenwarengruppenpreis As clsTabelle = New clsTabelle("Kundenwarengruppenpreis")
     Private _daArtikel, _
             _daArtikelSonderpreis, _
             _daKunden, _
