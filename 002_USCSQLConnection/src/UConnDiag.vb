@@ -334,12 +334,15 @@ Public Class UConnDiag
             sAccConnectionString = value
             'Alle Informationen aus dem ConnString auslesen
             ASB.ConnectionString = sAccConnectionString
+            ' The fields are filled from a builder of their own: each TextChanged rebuilds ASB from
+            ' the fields, which would overwrite the User ID and Password still to be read.
+            Dim gelesen As New OleDbConnectionStringBuilder With {.ConnectionString = sAccConnectionString}
             'Alle verfügbaren Eingabefelder füllen
-            tbDB.Text = ASB.DataSource
-            If ASB.PersistSecurityInfo Then
+            tbDB.Text = gelesen.DataSource
+            If gelesen.PersistSecurityInfo Then
                 radMit.Checked = True
-                tbACCID.Text = ASB.Item("User ID")
-                tbACCPW.Text = ASB.Item("Password")
+                tbACCID.Text = gelesen.Item("User ID")
+                tbACCPW.Text = gelesen.Item("Password")
             Else
                 radKeine.Checked = True
             End If
