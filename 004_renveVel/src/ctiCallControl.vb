@@ -54,6 +54,8 @@ Public Class ctiCallControl
     Private Function CleanNumber(ByVal sNumber As String) As String
         ' Input of exactly three characters is dialed without the outside-line prefix; the length
         ' is counted before cleaning. Otherwise "(030) 123" with prefix "0" becomes "0030123".
+        ' Input without a digit stays empty, so the prefix alone is never dialed.
+        If Regex.Replace(sNumber, sPattern, String.Empty) = String.Empty Then Return String.Empty
         If sNumber.Length = 3 Then Return Regex.Replace(sNumber, sPattern, String.Empty)
         Return Regex.Replace(_Amtskennziffer & sNumber, sPattern, String.Empty)
     End Function
@@ -181,7 +183,9 @@ Public Class ctiCallControl
         If e.Index = -1 Then Exit Sub
         e.DrawBackground()
         If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
-            e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(&H9D, &HEB, &H7C)), e.Bounds)
+            Using selected As Brush = New SolidBrush(Color.FromArgb(&H9D, &HEB, &H7C))
+                e.Graphics.FillRectangle(selected, e.Bounds)
+            End Using
         End If
         Using brush As Brush = New SolidBrush(Color.Black)
             e.Graphics.DrawString(lbStatus.GetItemText(lbStatus.Items(e.Index)), e.Font, brush, e.Bounds)
@@ -228,9 +232,9 @@ Public Class ctiCallControl
 
     'Neue Gesprächsdarstellung in der Liste
     Private Sub AddStatus(ByVal StatusText As String, ByVal PhoneNumber As String)
-        ' Entries without a number are never listed, so every item holds a number to redial or
-        ' search.
-        If PhoneNumber.Trim = String.Empty Then Exit Sub
+        ' Entries without a text are never listed; an entry without a number (an error text) is
+        ' listed, and redial and search skip it.
+        If StatusText.Trim = String.Empty Then Exit Sub
         Dim item As New ListBoxCallItem
 
         With item
@@ -280,9 +284,8 @@ Public Class ctiCallControl
     'Incoming Call Detected ===========================
     Private Sub AxetLine1_OnOffering(ByVal sender As Object, ByVal e As AxetTT37.IetLineEvents_OnOfferingEvent) Handles AxetLine1.OnOffering
 
-        ' Keeps the handle that was current before switching, for the comparison in
-        ' AxetLine1_OnConnectedID.
-        _connectedHandle = AxetLine1.CallHandle
+        ' Keeps the offered call's handle, for the comparison in AxetLine1_OnConnectedID.
+        _connectedHandle = e.callHandle
         _offeringHandle = e.callHandle
 
         ' Makes the offered call current so that CallCallerIDNumber reads this call.

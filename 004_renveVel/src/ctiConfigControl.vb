@@ -22,7 +22,7 @@ Public Class ctiConfigControl
         Try
             InitializeComponent()
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub

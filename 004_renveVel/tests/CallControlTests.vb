@@ -69,6 +69,8 @@ Public Class CallControlTests
     <Fact>
     Public Sub EnterInTheNumberBoxDialsTheCleanedNumber()
         Dim box As TextBox = CType(phone.Controls("TextPhoneNumber"), TextBox)
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("CALL", Button.Tag)
         box.Text = "(030) 123-4"
         Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal("00301234", line.CallPhoneNumber)
