@@ -67,7 +67,7 @@ public class AxetLineTests
         InShownForm(line =>
         {
             var seen = new List<string>();
-            line.OnOffering += (s, e) => seen.Add("Offering " + e.callHandle + " " + line.CallCallerIDNumber);
+            line.OnOffering += (s, e) => { line.CallHandle = e.callHandle; seen.Add("Offering " + e.callHandle + " " + line.CallCallerIDNumber); };
             line.OnConnected += (s, e) => seen.Add("Connected " + e.callHandle);
             line.OnConnectedID += (s, e) => seen.Add("ConnectedID " + e.callHandle + " " + line.CallConnectedIDNumber);
             line.OnCallEnd += (s, e) => seen.Add("CallEnd " + e.callHandle + " " + line.CallActive);

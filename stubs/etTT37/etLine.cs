@@ -115,7 +115,6 @@ namespace etTT37
         {
             Call call = new Call { Line = this, Handle = ++lastHandle, Number = number, Origin = origin };
             calls.Add(call.Handle, call);
-            current = call;
             return call;
         }
 
@@ -124,7 +123,7 @@ namespace etTT37
         {
             if (openLine == null) return Fail(LINEERR_INVALLINEHANDLE, "LINEERR_INVALLINEHANDLE: line not open");
             if (string.IsNullOrEmpty(CallPhoneNumber)) return Fail(LINEERR_INVALADDRESS, "LINEERR_INVALADDRESS: no number");
-            NewCall(CallPhoneNumber, LINECALLORIGIN_OUTBOUND);
+            current = NewCall(CallPhoneNumber, LINECALLORIGIN_OUTBOUND);
             return Fail(0, "");
         }
 
@@ -149,7 +148,8 @@ namespace etTT37
             return call;
         }
 
-        /// <summary>Far end: offers a call from callerNumber to the line opened last under that name; returns its handle.</summary>
+        /// <summary>Far end: offers a call from callerNumber to the line opened last under that name; returns its handle.
+        /// The line's current call stays as it was: OnOffering names the new one.</summary>
         public static int OfferCall(string line, string callerNumber)
         {
             etLine target = openLines.LastOrDefault(l => l.openLine == line);
