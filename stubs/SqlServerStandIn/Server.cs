@@ -1,9 +1,10 @@
 // Stand-in for SQL Server, which can't be had here. Not a database: a small server on loopback
 // that speaks just enough for Mono's SqlClient and the SqlDataSourceEnumerator stand-in. It
 // answers the SQL Server Browser protocol (SSRP) on UDP 1434 with a server name that reaches it
-// through loopback, and on TCP (port 1433 unless --port says otherwise) the TDS PRELOGIN (no
-// encryption), LOGIN7 checked against the logins given at its start (a wrong one gets "Login
-// failed"), and the query that SqlConnection.GetSchema("DataBases") sends, answered with the
+// through loopback (unless another stand-in holds UDP 1434 already), and on TCP (port 1433 unless
+// --port says otherwise) the TDS PRELOGIN (no encryption), LOGIN7 checked against the logins and
+// databases given at its start (a wrong login gets "Login failed", an unknown database "Cannot
+// open database"), and the query that SqlConnection.GetSchema("DataBases") sends, answered with the
 // databases given at its start.
 //   mono SqlServerStandIn.exe [--port N] --login USER:PASSWORD ... --database NAME ...
 using System;
@@ -28,13 +29,17 @@ namespace SqlServerStandIn
         readonly TcpListener tcp;
         readonly UdpClient udp;
 
+        /// <summary>How many TCP connections clients have opened to this server.</summary>
+        public int Connections { get; private set; }
+
         public Server(int port, IDictionary<string, string> logins, IEnumerable<string> databases)
         {
             this.port = port;
             this.logins = logins;
             this.databases = databases.ToArray();
             tcp = new TcpListener(IPAddress.Loopback, port);
-            udp = new UdpClient(new IPEndPoint(IPAddress.Loopback, 1434));
+            try { udp = new UdpClient(new IPEndPoint(IPAddress.Loopback, 1434)); }
+            catch (SocketException) { }
         }
 
         /// <summary>The name under which SqlClient reaches this server.</summary>
@@ -44,13 +49,13 @@ namespace SqlServerStandIn
         {
             tcp.Start();
             Background(AcceptLoop);
-            Background(BrowserLoop);
+            if (udp != null) Background(BrowserLoop);
         }
 
         public void Dispose()
         {
             tcp.Stop();
-            udp.Close();
+            udp?.Close();
         }
 
         static void Background(ThreadStart work) => new Thread(work) { IsBackground = true }.Start();
@@ -80,6 +85,7 @@ namespace SqlServerStandIn
                 while (true)
                 {
                     TcpClient client = tcp.AcceptTcpClient();
+                    Connections++;
                     Background(() => Serve(client));
                 }
             }
@@ -174,13 +180,15 @@ namespace SqlServerStandIn
 
         byte[] LoginAnswer(byte[] login, out bool ok)
         {
-            string user = LoginString(login, 40, false), password = LoginString(login, 44, true);
-            ok = logins.TryGetValue(user, out string expected) && expected == password;
+            string user = LoginString(login, 40, false), password = LoginString(login, 44, true), database = LoginString(login, 68, false);
+            bool loggedIn = logins.TryGetValue(user, out string expected) && expected == password;
+            ok = loggedIn && (database == "" || databases.Contains(database, StringComparer.OrdinalIgnoreCase));
             MemoryStream answer = new MemoryStream();
             BinaryWriter w = new BinaryWriter(answer);
             if (!ok)
             {
-                Error(w, 18456, 14, $"Login failed for user '{user}'.");
+                if (loggedIn) Error(w, 4060, 11, $"Cannot open database \"{database}\" requested by the login. The login failed.");
+                else Error(w, 18456, 14, $"Login failed for user '{user}'.");
                 w.Write(Done(0xFD, 0x0002, 0, 0));
                 return answer.ToArray();
             }
