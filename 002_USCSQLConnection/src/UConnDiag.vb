@@ -65,6 +65,8 @@ Public Class UConnDiag
 
         With CSB
             .DataSource = cbSQLSrvs.Text
+            ' A database picked earlier may not exist on this server; the list is read without one.
+            .Remove("Initial Catalog")
             'Konfiguration der Anmeldeart je nach wahl der RadioButtons
             'Hier wird direkt auf die CSB.ConnectionString geschrieben. 
             'Für diese Zuweisungen bertrachten Eigenschaften auslösen!!
@@ -82,8 +84,7 @@ Public Class UConnDiag
         'Verbindung erstellen, öffnen und Datenbanken auslesen.
         Dim woSqlConnection As SqlConnection
         ' The string is read only after the login fields are applied, so the connection opened
-        ' below uses the current radio button choice. Any InitialCatalog from an earlier selection
-        ' is still in CSB and goes into this string too.
+        ' below uses the current radio button choice.
         Dim constring = CSB.ConnectionString
 
         woSqlConnection = New SqlConnection(constring)
@@ -98,10 +99,12 @@ Public Class UConnDiag
                 'Den Wert der ersten Spalte (Datenbanken) ins Dropdown schreiben
                 cbDataBases.Items.Add(row(0).ToString())
             Next
+            woSqlConnection.Dispose()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", _
                             MessageBoxButtons.OK, _
                             MessageBoxIcon.Exclamation)
+            woSqlConnection.Dispose()
             woSqlConnection = Nothing
         End Try
 
@@ -161,6 +164,8 @@ Public Class UConnDiag
             If radWin.Checked Then
                 'Windows-Authentifizierung verwenden
                 .IntegratedSecurity = True
+                .Remove("User ID")
+                .Remove("Password")
             Else
                 'SQL-Authentifizierung
                 .IntegratedSecurity = False
@@ -278,6 +283,10 @@ Public Class UConnDiag
                 ' choose radMit. It must stay set whenever User ID and Password are added.
                 .Add("User ID", tbACCID.Text)
                 .Add("Password", tbACCPW.Text)
+            Else
+                .Remove("Persist Security Info")
+                .Remove("User ID")
+                .Remove("Password")
             End If
 
             'Speichern in eigene Variable

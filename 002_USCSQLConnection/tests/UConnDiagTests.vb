@@ -71,6 +71,10 @@ Public Class UConnDiagTests
         SqlLogin(server.Name, "geheim")
         Assert.Empty(DropDownDatabases())
         Assert.Equal({"Stamm", "SysPara"}, databases.Items.Cast(Of String)())
+        ' The list's connection is given back, so the next drop-down opens no other one.
+        Dim opened As Integer = server.Connections
+        DropDownDatabases()
+        Assert.Equal(opened, server.Connections)
 
         SqlLogin(server.Name, "falsch")
         Assert.StartsWith("Login failed for user 'sa'.", DropDownDatabases().Single())
@@ -94,6 +98,19 @@ Public Class UConnDiagTests
         Find(Of ComboBox)("cbDataBases").SelectedIndex = 1
         Assert.Equal({"Data Source=127.0.0.1;Initial Catalog=SysPara;Integrated Security=False;User ID=sa;Password=geheim"}, sql)
         Assert.Equal(sql(0), diag.SQLConnectionString)
+
+        ' A Windows login drops the SQL login.
+        Find(Of RadioButton)("radWin").Checked = True
+        Find(Of ComboBox)("cbDataBases").SelectedIndex = 0
+        Assert.Equal("Data Source=127.0.0.1;Initial Catalog=Stamm;Integrated Security=True", sql.Last())
+
+        ' Another server is asked for its own list, without the database picked on the first.
+        Using other As New SqlServerStandIn.Server(1435, New Dictionary(Of String, String) From {{"sa", "geheim"}}, {"Kasse"})
+            other.Start()
+            SqlLogin(other.Name, "geheim")
+            Assert.Empty(DropDownDatabases())
+            Assert.Equal({"Kasse"}, Find(Of ComboBox)("cbDataBases").Items.Cast(Of String)())
+        End Using
     End Sub
 
     <Fact>
@@ -131,6 +148,8 @@ Public Class UConnDiagTests
 
         Find(Of RadioButton)("radKeine").Checked = True
         Assert.False(Find(Of TextBox)("tbACCID").Enabled)
+        Find(Of TextBox)("tbDB").Text = "/daten/kunden.mdb"
+        Assert.Equal("Provider=Microsoft.Jet.Oledb.4.0;Data Source=/daten/kunden.mdb", access.Last())
         diag.AccConnectionString = "Provider=Microsoft.Jet.Oledb.4.0;Data Source=/daten/syspara.mdb;Persist Security Info=True;User ID=chef;Password=geheim"
         Assert.Equal("/daten/syspara.mdb", Find(Of TextBox)("tbDB").Text)
         Assert.True(Find(Of RadioButton)("radMit").Checked)
