@@ -17,23 +17,23 @@ namespace AxetTT37 {
         /// events below follow the same rule.
         /// </summary>
         public event AxetTT37.IetLineEvents_OnLineStateEventHandler OnLineState {
-			add { this.ab += value; }
-			remove { this.ab -= value; }
+			add { this.onLineState += value; }
+			remove { this.onLineState -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnProceedingEventHandler OnProceeding {
-			add { this.ac += value; }
-			remove { this.ac -= value; }
+			add { this.onProceeding += value; }
+			remove { this.onProceeding -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnToneSentEventHandler OnToneSent {
-			add { this.ad += value; }
-			remove { this.ad -= value; }
+			add { this.onToneSent += value; }
+			remove { this.onToneSent -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnIdleEventHandler OnIdle {
-			add { this.ae += value; }
-			remove { this.ae -= value; }
+			add { this.onIdle += value; }
+			remove { this.onIdle -= value; }
 		}
 
 		/// <summary>
@@ -41,63 +41,63 @@ namespace AxetTT37 {
 		/// sender and an EventArgs with no call data.
 		/// </summary>
 		public event System.EventHandler OnMessageOff {
-			add { this.af += value; }
-			remove { this.af -= value; }
+			add { this.onMessageOff += value; }
+			remove { this.onMessageOff -= value; }
 		}
 
 		public event System.EventHandler OnMessageOn {
-			add { this.ag += value; }
-			remove { this.ag -= value; }
+			add { this.onMessageOn += value; }
+			remove { this.onMessageOn -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnOfferingEventHandler OnOffering {
-			add { this.ah += value; }
-			remove { this.ah -= value; }
+			add { this.onOffering += value; }
+			remove { this.onOffering -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnRedirectingIDEventHandler OnRedirectingID {
-			add { this.ai += value; }
-			remove { this.ai -= value; }
+			add { this.onRedirectingID += value; }
+			remove { this.onRedirectingID -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnRedirectionIDEventHandler OnRedirectionID {
-			add { this.aj += value; }
-			remove { this.aj -= value; }
+			add { this.onRedirectionID += value; }
+			remove { this.onRedirectionID -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnRingEventHandler OnRing {
-			add { this.ak += value; }
-			remove { this.ak -= value; }
+			add { this.onRing += value; }
+			remove { this.onRing -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnRingBackEventHandler OnRingBack {
-			add { this.al += value; }
-			remove { this.al -= value; }
+			add { this.onRingBack += value; }
+			remove { this.onRingBack -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnSilenceEventHandler OnSilence {
-			add { this.am += value; }
-			remove { this.am -= value; }
+			add { this.onSilence += value; }
+			remove { this.onSilence -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnSpecialInfoEventHandler OnSpecialInfo {
-			add { this.an += value; }
-			remove { this.an -= value; }
+			add { this.onSpecialInfo += value; }
+			remove { this.onSpecialInfo -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnTAPIMessageEventHandler OnTAPIMessage {
-			add { this.ao += value; }
-			remove { this.ao -= value; }
+			add { this.onTAPIMessage += value; }
+			remove { this.onTAPIMessage -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnTAPIReplyEventHandler OnTAPIReply {
-			add { this.ap += value; }
-			remove { this.ap -= value; }
+			add { this.onTAPIReply += value; }
+			remove { this.onTAPIReply -= value; }
 		}
 
 		public event AxetTT37.IetLineEvents_OnLogEventHandler OnLog {
-			add { this.aq += value; }
-			remove { this.aq -= value; }
+			add { this.onLog += value; }
+			remove { this.onLog -= value; }
 		}
 
 		/// <summary>

@@ -829,25 +829,25 @@ namespace AxetTT37
         /// </summary>
         internal void RaiseOnOnAddressForward(object sender, IetLineEvents_OnAddressForwardEvent e)
         {
-            if (this.a != null)
+            if (this.onAddressForward != null)
             {
-                this.a(sender, e);
+                this.onAddressForward(sender, e);
             }
         }
 
         internal void RaiseOnOnAddressState(object sender, IetLineEvents_OnAddressStateEvent e)
         {
-            if (this.b != null)
+            if (this.onAddressState != null)
             {
-                this.b(sender, e);
+                this.onAddressState(sender, e);
             }
         }
 
         internal void RaiseOnOnBusy(object sender, IetLineEvents_OnBusyEvent e)
         {
-            if (this.c != null)
+            if (this.onBusy != null)
             {
-                this.c(sender, e);
+                this.onBusy(sender, e);
             }
         }
 
@@ -857,57 +857,57 @@ namespace AxetTT37
         /// </summary>
         internal void RaiseOnOnCallBegin(object sender, IetLineEvents_OnCallBeginEvent e)
         {
-            if (this.d != null)
+            if (this.onCallBegin != null)
             {
-                this.d(sender, e);
+                this.onCallBegin(sender, e);
             }
         }
 
         internal void RaiseOnOnCalledID(object sender, IetLineEvents_OnCalledIDEvent e)
         {
-            if (this.f != null)
+            if (this.onCalledID != null)
             {
-                this.f(sender, e);
+                this.onCalledID(sender, e);
             }
         }
 
         internal void RaiseOnOnCallEnd(object sender, IetLineEvents_OnCallEndEvent e)
         {
-            if (this.g != null)
+            if (this.onCallEnd != null)
             {
-                this.g(sender, e);
+                this.onCallEnd(sender, e);
             }
         }
 
         internal void RaiseOnOnCallerID(object sender, IetLineEvents_OnCallerIDEvent e)
         {
-            if (this.h != null)
+            if (this.onCallerID != null)
             {
-                this.h(sender, e);
+                this.onCallerID(sender, e);
             }
         }
 
         internal void RaiseOnOnCallInfo(object sender, IetLineEvents_OnCallInfoEvent e)
         {
-            if (this.i != null)
+            if (this.onCallInfo != null)
             {
-                this.i(sender, e);
+                this.onCallInfo(sender, e);
             }
         }
 
         internal void RaiseOnOnCallMediaModeChange(object sender, IetLineEvents_OnCallMediaModeChangeEvent e)
         {
-            if (this.j != null)
+            if (this.onCallMediaModeChange != null)
             {
-                this.j(sender, e);
+                this.onCallMediaModeChange(sender, e);
             }
         }
 
         internal void RaiseOnOnCallOwnerChange(object sender, IetLineEvents_OnCallOwnerChangeEvent e)
         {
-            if (this.k != null)
+            if (this.onCallOwnerChange != null)
             {
-                this.k(sender, e);
+                this.onCallOwnerChange(sender, e);
             }
         }
 
@@ -917,33 +917,33 @@ namespace AxetTT37
         /// </summary>
         internal void RaiseOnOnCallState(object sender, IetLineEvents_OnCallStateEvent e)
         {
-            if (this.l != null)
+            if (this.onCallState != null)
             {
-                this.l(sender, e);
+                this.onCallState(sender, e);
             }
         }
 
         internal void RaiseOnOnConferenced(object sender, IetLineEvents_OnConferencedEvent e)
         {
-            if (this.m != null)
+            if (this.onConferenced != null)
             {
-                this.m(sender, e);
+                this.onConferenced(sender, e);
             }
         }
 
         internal void RaiseOnOnConnected(object sender, IetLineEvents_OnConnectedEvent e)
         {
-            if (this.n != null)
+            if (this.onConnected != null)
             {
-                this.n(sender, e);
+                this.onConnected(sender, e);
             }
         }
 
         internal void RaiseOnOnConnectedID(object sender, IetLineEvents_OnConnectedIDEvent e)
         {
-            if (this.o != null)
+            if (this.onConnectedID != null)
             {
-                this.o(sender, e);
+                this.onConnectedID(sender, e);
             }
         }
 
@@ -953,57 +953,57 @@ namespace AxetTT37
         /// </summary>
         internal void RaiseOnOnDevSpecific(object sender, IetLineEvents_OnDevSpecificEvent e)
         {
-            if (this.p != null)
+            if (this.onDevSpecific != null)
             {
-                this.p(sender, e);
+                this.onDevSpecific(sender, e);
             }
         }
 
         internal void RaiseOnOnDevSpecificFeature(object sender, IetLineEvents_OnDevSpecificFeatureEvent e)
         {
-            if (this.q != null)
+            if (this.onDevSpecificFeature != null)
             {
-                this.q(sender, e);
+                this.onDevSpecificFeature(sender, e);
             }
         }
 
         internal void RaiseOnOnDialing(object sender, IetLineEvents_OnDialingEvent e)
         {
-            if (this.r != null)
+            if (this.onDialing != null)
             {
-                this.r(sender, e);
+                this.onDialing(sender, e);
             }
         }
 
         internal void RaiseOnOnDialtone(object sender, IetLineEvents_OnDialtoneEvent e)
         {
-            if (this.s != null)
+            if (this.onDialtone != null)
             {
-                this.s(sender, e);
+                this.onDialtone(sender, e);
             }
         }
 
         internal void RaiseOnOnDigitReceived(object sender, IetLineEvents_OnDigitReceivedEvent e)
         {
-            if (this.t != null)
+            if (this.onDigitReceived != null)
             {
-                this.t(sender, e);
+                this.onDigitReceived(sender, e);
             }
         }
 
         internal void RaiseOnOnDigitsGathered(object sender, IetLineEvents_OnDigitsGatheredEvent e)
         {
-            if (this.u != null)
+            if (this.onDigitsGathered != null)
             {
-                this.u(sender, e);
+                this.onDigitsGathered(sender, e);
             }
         }
 
         internal void RaiseOnOnDigitsSent(object sender, IetLineEvents_OnDigitsSentEvent e)
         {
-            if (this.v != null)
+            if (this.onDigitsSent != null)
             {
-                this.v(sender, e);
+                this.onDigitsSent(sender, e);
             }
         }
 
@@ -1013,9 +1013,9 @@ namespace AxetTT37
         /// </summary>
         internal void RaiseOnOnDisconnected(object sender, IetLineEvents_OnDisconnectedEvent e)
         {
-            if (this.w != null)
+            if (this.onDisconnected != null)
             {
-                this.w(sender, e);
+                this.onDisconnected(sender, e);
             }
         }
     }

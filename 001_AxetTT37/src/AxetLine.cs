@@ -8,44 +8,44 @@ namespace AxetTT37 {
         
         private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
         
-        private IetLineEvents_OnAddressForwardEventHandler a;
-        private IetLineEvents_OnAddressStateEventHandler b;
-        private IetLineEvents_OnBusyEventHandler c;
-        private IetLineEvents_OnCallBeginEventHandler d;
-        private IetLineEvents_OnCalledIDEventHandler f;
-        private IetLineEvents_OnCallEndEventHandler g;
-        private IetLineEvents_OnCallerIDEventHandler h;
-        private IetLineEvents_OnCallInfoEventHandler i;
-        private IetLineEvents_OnCallMediaModeChangeEventHandler j;
-        private IetLineEvents_OnCallOwnerChangeEventHandler k;
-        private IetLineEvents_OnCallStateEventHandler l;
-        private IetLineEvents_OnConferencedEventHandler m;
-        private IetLineEvents_OnConnectedEventHandler n;
-        private IetLineEvents_OnConnectedIDEventHandler o;
-        private IetLineEvents_OnDevSpecificEventHandler p;
-        private IetLineEvents_OnDevSpecificFeatureEventHandler q;
-        private IetLineEvents_OnDialingEventHandler r;
-        private IetLineEvents_OnDialtoneEventHandler s;
-        private IetLineEvents_OnDigitReceivedEventHandler t;
-        private IetLineEvents_OnDigitsGatheredEventHandler u;
-        private IetLineEvents_OnDigitsSentEventHandler v;
-        private IetLineEvents_OnDisconnectedEventHandler w;
-        private IetLineEvents_OnLineStateEventHandler ab;
-        private IetLineEvents_OnProceedingEventHandler ac;
-        private IetLineEvents_OnToneSentEventHandler ad;
-        private IetLineEvents_OnIdleEventHandler ae;
-        private System.EventHandler af;
-        private System.EventHandler ag;
-        private IetLineEvents_OnOfferingEventHandler ah;
-        private IetLineEvents_OnRedirectingIDEventHandler ai;
-        private IetLineEvents_OnRedirectionIDEventHandler aj;
-        private IetLineEvents_OnRingEventHandler ak;
-        private IetLineEvents_OnRingBackEventHandler al;
-        private IetLineEvents_OnSilenceEventHandler am;
-        private IetLineEvents_OnSpecialInfoEventHandler an;
-        private IetLineEvents_OnTAPIMessageEventHandler ao;
-        private IetLineEvents_OnTAPIReplyEventHandler ap;
-        private IetLineEvents_OnLogEventHandler aq;
+        private IetLineEvents_OnAddressForwardEventHandler onAddressForward;
+        private IetLineEvents_OnAddressStateEventHandler onAddressState;
+        private IetLineEvents_OnBusyEventHandler onBusy;
+        private IetLineEvents_OnCallBeginEventHandler onCallBegin;
+        private IetLineEvents_OnCalledIDEventHandler onCalledID;
+        private IetLineEvents_OnCallEndEventHandler onCallEnd;
+        private IetLineEvents_OnCallerIDEventHandler onCallerID;
+        private IetLineEvents_OnCallInfoEventHandler onCallInfo;
+        private IetLineEvents_OnCallMediaModeChangeEventHandler onCallMediaModeChange;
+        private IetLineEvents_OnCallOwnerChangeEventHandler onCallOwnerChange;
+        private IetLineEvents_OnCallStateEventHandler onCallState;
+        private IetLineEvents_OnConferencedEventHandler onConferenced;
+        private IetLineEvents_OnConnectedEventHandler onConnected;
+        private IetLineEvents_OnConnectedIDEventHandler onConnectedID;
+        private IetLineEvents_OnDevSpecificEventHandler onDevSpecific;
+        private IetLineEvents_OnDevSpecificFeatureEventHandler onDevSpecificFeature;
+        private IetLineEvents_OnDialingEventHandler onDialing;
+        private IetLineEvents_OnDialtoneEventHandler onDialtone;
+        private IetLineEvents_OnDigitReceivedEventHandler onDigitReceived;
+        private IetLineEvents_OnDigitsGatheredEventHandler onDigitsGathered;
+        private IetLineEvents_OnDigitsSentEventHandler onDigitsSent;
+        private IetLineEvents_OnDisconnectedEventHandler onDisconnected;
+        private IetLineEvents_OnLineStateEventHandler onLineState;
+        private IetLineEvents_OnProceedingEventHandler onProceeding;
+        private IetLineEvents_OnToneSentEventHandler onToneSent;
+        private IetLineEvents_OnIdleEventHandler onIdle;
+        private System.EventHandler onMessageOff;
+        private System.EventHandler onMessageOn;
+        private IetLineEvents_OnOfferingEventHandler onOffering;
+        private IetLineEvents_OnRedirectingIDEventHandler onRedirectingID;
+        private IetLineEvents_OnRedirectionIDEventHandler onRedirectionID;
+        private IetLineEvents_OnRingEventHandler onRing;
+        private IetLineEvents_OnRingBackEventHandler onRingBack;
+        private IetLineEvents_OnSilenceEventHandler onSilence;
+        private IetLineEvents_OnSpecialInfoEventHandler onSpecialInfo;
+        private IetLineEvents_OnTAPIMessageEventHandler onTAPIMessage;
+        private IetLineEvents_OnTAPIReplyEventHandler onTAPIReply;
+        private IetLineEvents_OnLogEventHandler onLog;
         
         public AxetLine() : 
                 base("2a5fd440-deca-4546-8901-da0e773822d3") {
@@ -174,208 +174,208 @@ namespace AxetTT37 {
         }
 
         public event IetLineEvents_OnAddressForwardEventHandler OnAddressForward {
-            add { this.a += value; }
-            remove { this.a -= value; }
+            add { this.onAddressForward += value; }
+            remove { this.onAddressForward -= value; }
         }
 
         public event IetLineEvents_OnAddressStateEventHandler OnAddressState {
-            add { this.b += value; }
-            remove { this.b -= value; }
+            add { this.onAddressState += value; }
+            remove { this.onAddressState -= value; }
         }
 
         public event IetLineEvents_OnBusyEventHandler OnBusy {
-            add { this.c += value; }
-            remove { this.c -= value; }
+            add { this.onBusy += value; }
+            remove { this.onBusy -= value; }
         }
 
         public event IetLineEvents_OnCallBeginEventHandler OnCallBegin {
-            add { this.d += value; }
-            remove { this.d -= value; }
+            add { this.onCallBegin += value; }
+            remove { this.onCallBegin -= value; }
         }
 
         public event IetLineEvents_OnCalledIDEventHandler OnCalledID {
-            add { this.f += value; }
-            remove { this.f -= value; }
+            add { this.onCalledID += value; }
+            remove { this.onCalledID -= value; }
         }
 
         public event IetLineEvents_OnCallEndEventHandler OnCallEnd {
-            add { this.g += value; }
-            remove { this.g -= value; }
+            add { this.onCallEnd += value; }
+            remove { this.onCallEnd -= value; }
         }
 
         public event IetLineEvents_OnCallerIDEventHandler OnCallerID {
-            add { this.h += value; }
-            remove { this.h -= value; }
+            add { this.onCallerID += value; }
+            remove { this.onCallerID -= value; }
         }
 
         public event IetLineEvents_OnCallInfoEventHandler OnCallInfo {
-            add { this.i += value; }
-            remove { this.i -= value; }
+            add { this.onCallInfo += value; }
+            remove { this.onCallInfo -= value; }
         }
 
         public event IetLineEvents_OnCallMediaModeChangeEventHandler OnCallMediaModeChange {
-            add { this.j += value; }
-            remove { this.j -= value; }
+            add { this.onCallMediaModeChange += value; }
+            remove { this.onCallMediaModeChange -= value; }
         }
 
         public event IetLineEvents_OnCallOwnerChangeEventHandler OnCallOwnerChange {
-            add { this.k += value; }
-            remove { this.k -= value; }
+            add { this.onCallOwnerChange += value; }
+            remove { this.onCallOwnerChange -= value; }
         }
 
         public event IetLineEvents_OnCallStateEventHandler OnCallState {
-            add { this.l += value; }
-            remove { this.l -= value; }
+            add { this.onCallState += value; }
+            remove { this.onCallState -= value; }
         }
 
         public event IetLineEvents_OnConferencedEventHandler OnConferenced {
-            add { this.m += value; }
-            remove { this.m -= value; }
+            add { this.onConferenced += value; }
+            remove { this.onConferenced -= value; }
         }
 
         public event IetLineEvents_OnConnectedEventHandler OnConnected {
-            add { this.n += value; }
-            remove { this.n -= value; }
+            add { this.onConnected += value; }
+            remove { this.onConnected -= value; }
         }
 
         public event IetLineEvents_OnConnectedIDEventHandler OnConnectedID {
-            add { this.o += value; }
-            remove { this.o -= value; }
+            add { this.onConnectedID += value; }
+            remove { this.onConnectedID -= value; }
         }
 
         public event IetLineEvents_OnDevSpecificEventHandler OnDevSpecific {
-            add { this.p += value; }
-            remove { this.p -= value; }
+            add { this.onDevSpecific += value; }
+            remove { this.onDevSpecific -= value; }
         }
 
         public event IetLineEvents_OnDevSpecificFeatureEventHandler OnDevSpecificFeature {
-            add { this.q += value; }
-            remove { this.q -= value; }
+            add { this.onDevSpecificFeature += value; }
+            remove { this.onDevSpecificFeature -= value; }
         }
 
         public event IetLineEvents_OnDialingEventHandler OnDialing {
-            add { this.r += value; }
-            remove { this.r -= value; }
+            add { this.onDialing += value; }
+            remove { this.onDialing -= value; }
         }
 
         public event IetLineEvents_OnDialtoneEventHandler OnDialtone {
-            add { this.s += value; }
-            remove { this.s -= value; }
+            add { this.onDialtone += value; }
+            remove { this.onDialtone -= value; }
         }
 
         public event IetLineEvents_OnDigitReceivedEventHandler OnDigitReceived {
-            add { this.t += value; }
-            remove { this.t -= value; }
+            add { this.onDigitReceived += value; }
+            remove { this.onDigitReceived -= value; }
         }
 
         public event IetLineEvents_OnDigitsGatheredEventHandler OnDigitsGathered {
-            add { this.u += value; }
-            remove { this.u -= value; }
+            add { this.onDigitsGathered += value; }
+            remove { this.onDigitsGathered -= value; }
         }
 
         public event IetLineEvents_OnDigitsSentEventHandler OnDigitsSent {
-            add { this.v += value; }
-            remove { this.v -= value; }
+            add { this.onDigitsSent += value; }
+            remove { this.onDigitsSent -= value; }
         }
 
         public event IetLineEvents_OnDisconnectedEventHandler OnDisconnected {
-            add { this.w += value; }
-            remove { this.w -= value; }
+            add { this.onDisconnected += value; }
+            remove { this.onDisconnected -= value; }
         }
 
         internal void RaiseOnOnLineState(object sender, IetLineEvents_OnLineStateEvent e) {
-            if (this.ab != null) {
-                this.ab(sender, e);
+            if (this.onLineState != null) {
+                this.onLineState(sender, e);
             }
         }
 
         internal void RaiseOnOnProceeding(object sender, IetLineEvents_OnProceedingEvent e) {
-            if (this.ac != null) {
-                this.ac(sender, e);
+            if (this.onProceeding != null) {
+                this.onProceeding(sender, e);
             }
         }
 
         internal void RaiseOnOnToneSent(object sender, IetLineEvents_OnToneSentEvent e) {
-            if (this.ad != null) {
-                this.ad(sender, e);
+            if (this.onToneSent != null) {
+                this.onToneSent(sender, e);
             }
         }
 
         internal void RaiseOnOnIdle(object sender, IetLineEvents_OnIdleEvent e) {
-            if (this.ae != null) {
-                this.ae(sender, e);
+            if (this.onIdle != null) {
+                this.onIdle(sender, e);
             }
         }
 
         internal void RaiseOnOnMessageOff(object sender, System.EventArgs e) {
-            if (this.af != null) {
-                this.af(sender, e);
+            if (this.onMessageOff != null) {
+                this.onMessageOff(sender, e);
             }
         }
 
         internal void RaiseOnOnMessageOn(object sender, System.EventArgs e) {
-            if (this.ag != null) {
-                this.ag(sender, e);
+            if (this.onMessageOn != null) {
+                this.onMessageOn(sender, e);
             }
         }
 
         internal void RaiseOnOnOffering(object sender, IetLineEvents_OnOfferingEvent e) {
-            if (this.ah != null) {
-                this.ah(sender, e);
+            if (this.onOffering != null) {
+                this.onOffering(sender, e);
             }
         }
 
         internal void RaiseOnOnRedirectingID(object sender, IetLineEvents_OnRedirectingIDEvent e) {
-            if (this.ai != null) {
-                this.ai(sender, e);
+            if (this.onRedirectingID != null) {
+                this.onRedirectingID(sender, e);
             }
         }
 
         internal void RaiseOnOnRedirectionID(object sender, IetLineEvents_OnRedirectionIDEvent e) {
-            if (this.aj != null) {
-                this.aj(sender, e);
+            if (this.onRedirectionID != null) {
+                this.onRedirectionID(sender, e);
             }
         }
 
         internal void RaiseOnOnRing(object sender, IetLineEvents_OnRingEvent e) {
-            if (this.ak != null) {
-                this.ak(sender, e);
+            if (this.onRing != null) {
+                this.onRing(sender, e);
             }
         }
 
         internal void RaiseOnOnRingBack(object sender, IetLineEvents_OnRingBackEvent e) {
-            if (this.al != null) {
-                this.al(sender, e);
+            if (this.onRingBack != null) {
+                this.onRingBack(sender, e);
             }
         }
 
         internal void RaiseOnOnSilence(object sender, IetLineEvents_OnSilenceEvent e) {
-            if (this.am != null) {
-                this.am(sender, e);
+            if (this.onSilence != null) {
+                this.onSilence(sender, e);
             }
         }
 
         internal void RaiseOnOnSpecialInfo(object sender, IetLineEvents_OnSpecialInfoEvent e) {
-            if (this.an != null) {
-                this.an(sender, e);
+            if (this.onSpecialInfo != null) {
+                this.onSpecialInfo(sender, e);
             }
         }
 
         internal void RaiseOnOnTAPIMessage(object sender, IetLineEvents_OnTAPIMessageEvent e) {
-            if (this.ao != null) {
-                this.ao(sender, e);
+            if (this.onTAPIMessage != null) {
+                this.onTAPIMessage(sender, e);
             }
         }
 
         internal void RaiseOnOnTAPIReply(object sender, IetLineEvents_OnTAPIReplyEvent e) {
-            if (this.ap != null) {
-                this.ap(sender, e);
+            if (this.onTAPIReply != null) {
+                this.onTAPIReply(sender, e);
             }
         }
 
         internal void RaiseOnOnLog(object sender, IetLineEvents_OnLogEvent e) {
-            if (this.aq != null) {
-                this.aq(sender, e);
+            if (this.onLog != null) {
+                this.onLog(sender, e);
             }
         }
     }
