@@ -16,13 +16,11 @@ namespace AxetTT37
             // loses the named error above and fails with NullReferenceException instead.
             get
             {
-                // The cast to object makes this a plain reference test on the field, so no
-                // equality operator can take part in it. A null ocx means there is no live control
-                // to forward to, and reading a member through it would throw
-                // NullReferenceException. This check turns that into an
+                // A null ocx means there is no live control to forward to, and reading a member
+                // through it would throw NullReferenceException. This check turns that into an
                 // InvalidActiveXStateException naming the property and the kind of access. Every
                 // getter and setter in this file makes the same check before touching ocx.
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     // The string and PropertyGet only feed the exception message. Nothing checks
                     // the string against the property, so it must be renamed by hand along with
@@ -36,7 +34,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     // Setters pass PropertySet so the message tells a failed write from a failed
                     // read on the same property.
@@ -61,7 +59,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallConnectedIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -69,7 +67,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallConnectedIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -90,7 +88,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorDigitsActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -98,7 +96,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorDigitsActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -113,14 +111,14 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
                 return this.ocx.CallMonitorMediaModesActive;
             }
             set {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -139,7 +137,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesMediaModes", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -147,7 +145,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesMediaModes", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -166,7 +164,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorSilenceActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -174,7 +172,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorSilenceActive", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -192,7 +190,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorSilenceDuration", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -200,7 +198,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorSilenceDuration", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -220,7 +218,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -228,7 +226,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -242,7 +240,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -250,7 +248,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -268,7 +266,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersFlags", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -276,7 +274,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersFlags", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -295,7 +293,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersDefaults", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -303,7 +301,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersDefaults", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -317,7 +315,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersMediaMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -325,7 +323,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersMediaMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -343,7 +341,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersNoAnswerTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -351,7 +349,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersNoAnswerTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -370,7 +368,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDEventFilter", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -378,7 +376,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDEventFilter", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -396,7 +394,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDFormatName", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -404,7 +402,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDFormatName", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -418,7 +416,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -426,7 +424,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -440,7 +438,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDEventFilter", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -448,7 +446,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDEventFilter", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -462,7 +460,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDFormatName", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -470,7 +468,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDFormatName", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -484,7 +482,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -492,7 +490,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDMaskNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -510,7 +508,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -518,7 +516,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -532,7 +530,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -540,7 +538,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -558,14 +556,14 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersFlags", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
                 return this.ocx.ConferenceParametersFlags;
             }
             set {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersFlags", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -583,7 +581,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersDefaults", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -591,7 +589,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersDefaults", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -605,7 +603,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersMediaMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -613,7 +611,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersMediaMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -627,7 +625,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersNoAnswerTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -635,7 +633,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersNoAnswerTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -653,7 +651,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CommEnabled", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -661,7 +659,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CommEnabled", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -679,7 +677,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CommDeviceClass", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -687,7 +685,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("CommDeviceClass", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -704,7 +702,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceIdleDelay", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -712,7 +710,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceIdleDelay", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -730,7 +728,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceUnformatPhoneNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -738,7 +736,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceUnformatPhoneNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -752,7 +750,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceTranslatePhoneNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -760,7 +758,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceTranslatePhoneNumber", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -774,7 +772,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PhoneDeviceClass", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -782,7 +780,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PhoneDeviceClass", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -801,7 +799,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeMonitor", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -809,7 +807,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeMonitor", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -823,14 +821,14 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeNone", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
                 return this.ocx.PrivilegeNone;
             }
             set {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeNone", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -844,7 +842,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeOwner", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -852,7 +850,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeOwner", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -870,14 +868,14 @@ namespace AxetTT37
             // This getter is laid out with compact braces but keeps the same order of steps: throw
             // first while ocx is null, then read.
             get {
-                if ((object)this.ocx == null) {
+                if (this.ocx == null) {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TAPIReplyTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
                 return this.ocx.TAPIReplyTimeout;
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TAPIReplyTimeout", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -895,7 +893,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -903,7 +901,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersAddressID", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
@@ -917,7 +915,7 @@ namespace AxetTT37
         {
             get
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
@@ -925,7 +923,7 @@ namespace AxetTT37
             }
             set
             {
-                if ((object)this.ocx == null)
+                if (this.ocx == null)
                 {
                     throw new global::System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersBearerMode", global::System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
