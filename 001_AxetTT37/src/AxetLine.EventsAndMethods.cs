@@ -118,10 +118,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawTextBiDiModeFlagsReadingOnly", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			// retVal is kept in a local only to return it. Reading it and returning it act as one
-			// step with no other work between them.
-			int retVal =  this.ocx.DrawTextBiDiModeFlagsReadingOnly();
-			return retVal;
+			return this.ocx.DrawTextBiDiModeFlagsReadingOnly();
 		}
 		
 		public virtual void InitiateAction() {
@@ -135,24 +132,21 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsRightToLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.IsRightToLeft();
-			return retVal;
+			return this.ocx.IsRightToLeft();
 		}
 		
 		public virtual bool UseRightToLeftReading() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftReading", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.UseRightToLeftReading();
-			return retVal;
+			return this.ocx.UseRightToLeftReading();
 		}
 		
 		public virtual bool UseRightToLeftScrollBar() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftScrollBar", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.UseRightToLeftScrollBar();
-			return retVal;
+			return this.ocx.UseRightToLeftScrollBar();
 		}
 		
 		/// <summary>
@@ -163,8 +157,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLFEATURES", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string retVal =  this.ocx.StringLINECALLFEATURES(iValue);
-			return retVal;
+			return this.ocx.StringLINECALLFEATURES(iValue);
 		}
 		
 		/// <summary>
@@ -175,8 +168,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLFEATURES2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string retVal =  this.ocx.StringLINECALLFEATURES2(iValue);
-			return retVal;
+			return this.ocx.StringLINECALLFEATURES2(iValue);
 		}
 		
 		/// <summary>
@@ -199,16 +191,14 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHangup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallHangup();
-			return retVal;
+			return this.ocx.CallHangup();
 		}
 		
 		public virtual bool CallHold() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallHold();
-			return retVal;
+			return this.ocx.CallHold();
 		}
 		
 		/// <summary>
@@ -220,8 +210,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendDigits", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallSendDigits(sDigits, dwDuration);
-			return retVal;
+			return this.ocx.CallSendDigits(sDigits, dwDuration);
 		}
 		
 		/// <summary>
@@ -232,8 +221,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendPulseDigits", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallSendPulseDigits(sDigits, dwDuration);
-			return retVal;
+			return this.ocx.CallSendPulseDigits(sDigits, dwDuration);
 		}
 		
 		/// <summary>
@@ -243,24 +231,21 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallSendTone", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallSendTone(iTone, dwDuration);
-			return retVal;
+			return this.ocx.CallSendTone(iTone, dwDuration);
 		}
 		
 		public virtual bool CallTransfer() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallTransfer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallTransfer();
-			return retVal;
+			return this.ocx.CallTransfer();
 		}
 		
 		public virtual bool CallUnhold() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallUnhold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallUnhold();
-			return retVal;
+			return this.ocx.CallUnhold();
 		}
 		
 		/// <summary>
@@ -271,8 +256,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallGetInfo", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallGetInfo();
-			return retVal;
+			return this.ocx.CallGetInfo();
 		}
 		
 		/// <summary>
@@ -283,32 +267,28 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogAdd(time, newStr);
-			return retVal;
+			return this.ocx.TeleScopeLogAdd(time, newStr);
 		}
 		
 		public virtual bool TeleScopeLogClear() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogClear", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogClear();
-			return retVal;
+			return this.ocx.TeleScopeLogClear();
 		}
 		
 		public virtual bool TeleScopeLogCopy() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogCopy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogCopy();
-			return retVal;
+			return this.ocx.TeleScopeLogCopy();
 		}
 		
 		public virtual bool TeleScopeLogPrint() {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogPrint", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogPrint();
-			return retVal;
+			return this.ocx.TeleScopeLogPrint();
 		}
 		
 		/// <summary>
@@ -318,8 +298,7 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogUpdate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogUpdate(newStr);
-			return retVal;
+			return this.ocx.TeleScopeLogUpdate(newStr);
 		}
 		
 		/// <summary>
@@ -330,112 +309,98 @@ namespace AxetTT37 {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.TeleScopeLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool TeleScopeLogLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TeleScopeLogLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.TeleScopeLogLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.TeleScopeLogLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool AboutLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AboutLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.AboutLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.AboutLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool AddressLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.AddressLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.AddressLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool AddressCapabilitiesLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressCapabilitiesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.AddressCapabilitiesLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.AddressCapabilitiesLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool AddressForwardLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressForwardLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.AddressForwardLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.AddressForwardLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool AddressForwardParametersLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AddressForwardParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.AddressForwardParametersLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.AddressForwardParametersLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallCalledIDLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallCalledIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallCalledIDLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallCalledIDLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallCallerIDLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallCallerIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallCallerIDLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallCallerIDLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallConnectedIDLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallConnectedIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallConnectedIDLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallConnectedIDLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallGatherDigitsLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallGatherDigitsLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallGatherDigitsLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallGatherDigitsLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallMonitorDigitsLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorDigitsLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallMonitorDigitsLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallMonitorDigitsLogProperties(title, parentProp, indent);
 		}
 		
 		public virtual bool CallMonitorMediaModesLogProperties(string title, string parentProp, string indent) {
 			if ((this.ocx == null)) {
 				throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallMonitorMediaModesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool retVal =  this.ocx.CallMonitorMediaModesLogProperties(title, parentProp, indent);
-			return retVal;
+			return this.ocx.CallMonitorMediaModesLogProperties(title, parentProp, indent);
 		}
     }
 }

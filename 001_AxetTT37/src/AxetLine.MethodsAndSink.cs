@@ -24,8 +24,7 @@ namespace AxetTT37
             }
             // All three parameters are strings, so a reordering at a call site still compiles; the
             // order here must match the control's signature.
-            bool ret = ocx.CallMonitorSilenceLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.CallMonitorSilenceLogProperties(title, parentProp, indent);
         }
         public virtual bool CallParametersLogProperties(string title, string parentProp, string indent)
         {
@@ -33,8 +32,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallParametersLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.CallParametersLogProperties(title, parentProp, indent);
         }
         public virtual bool CallRedirectingIDLogProperties(string title, string parentProp, string indent)
         {
@@ -42,8 +40,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectingIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallRedirectingIDLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.CallRedirectingIDLogProperties(title, parentProp, indent);
         }
         public virtual bool CallRedirectionIDLogProperties(string title, string parentProp, string indent)
         {
@@ -51,8 +48,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirectionIDLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallRedirectionIDLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.CallRedirectionIDLogProperties(title, parentProp, indent);
         }
         public virtual bool CommLogProperties(string title, string parentProp, string indent)
         {
@@ -60,8 +56,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CommLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CommLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.CommLogProperties(title, parentProp, indent);
         }
         public virtual bool ConferenceLogProperties(string title, string parentProp, string indent)
         {
@@ -69,8 +64,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.ConferenceLogProperties(title, parentProp, indent);
         }
         public virtual bool ConferenceParametersLogProperties(string title, string parentProp, string indent)
         {
@@ -78,8 +72,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceParametersLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.ConferenceParametersLogProperties(title, parentProp, indent);
         }
         public virtual bool DeviceLogProperties(string title, string parentProp, string indent)
         {
@@ -87,8 +80,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.DeviceLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.DeviceLogProperties(title, parentProp, indent);
         }
         public virtual bool DeviceCapabilitiesLogProperties(string title, string parentProp, string indent)
         {
@@ -96,8 +88,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceCapabilitiesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.DeviceCapabilitiesLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.DeviceCapabilitiesLogProperties(title, parentProp, indent);
         }
         public virtual bool DeviceMediaModesLogProperties(string title, string parentProp, string indent)
         {
@@ -105,8 +96,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceMediaModesLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.DeviceMediaModesLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.DeviceMediaModesLogProperties(title, parentProp, indent);
         }
         public virtual bool ErrorLogProperties(string title, string parentProp, string indent)
         {
@@ -114,8 +104,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ErrorLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.ErrorLogProperties(title, parentProp, indent);
         }
         public virtual bool LineLogProperties(string title, string parentProp, string indent)
         {
@@ -123,8 +112,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LineLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.LineLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.LineLogProperties(title, parentProp, indent);
         }
         public virtual bool PhoneLogProperties(string title, string parentProp, string indent)
         {
@@ -132,8 +120,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PhoneLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.PhoneLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.PhoneLogProperties(title, parentProp, indent);
         }
         public virtual bool PopupLogProperties(string title, string parentProp, string indent)
         {
@@ -141,8 +128,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PopupLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.PopupLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.PopupLogProperties(title, parentProp, indent);
         }
         public virtual bool PrivilegeLogProperties(string title, string parentProp, string indent)
         {
@@ -150,8 +136,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrivilegeLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.PrivilegeLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.PrivilegeLogProperties(title, parentProp, indent);
         }
         public virtual bool TAPILogProperties(string title, string parentProp, string indent)
         {
@@ -159,8 +144,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TAPILogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TAPILogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.TAPILogProperties(title, parentProp, indent);
         }
         public virtual bool TerminalLogProperties(string title, string parentProp, string indent)
         {
@@ -168,8 +152,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TerminalLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TerminalLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.TerminalLogProperties(title, parentProp, indent);
         }
         public virtual bool TransferLogProperties(string title, string parentProp, string indent)
         {
@@ -177,8 +160,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.TransferLogProperties(title, parentProp, indent);
         }
         public virtual bool TransferParametersLogProperties(string title, string parentProp, string indent)
         {
@@ -186,8 +168,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferParametersLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferParametersLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.TransferParametersLogProperties(title, parentProp, indent);
         }
         public virtual bool WavePlayLogProperties(string title, string parentProp, string indent)
         {
@@ -195,8 +176,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WavePlayLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.WavePlayLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.WavePlayLogProperties(title, parentProp, indent);
         }
         public virtual bool WaveRecordLogProperties(string title, string parentProp, string indent)
         {
@@ -204,8 +184,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WaveRecordLogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.WaveRecordLogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.WaveRecordLogProperties(title, parentProp, indent);
         }
         /// <summary>
         /// This takes no arguments, so the device it acts on is state held inside the control
@@ -217,8 +196,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceConfigure", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.DeviceConfigure();
-            return ret;
+            return ocx.DeviceConfigure();
         }
         /// <summary>
         /// This has no call argument. Which call is answered is decided inside the control, and the
@@ -230,8 +208,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallAnswer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallAnswer();
-            return ret;
+            return ocx.CallAnswer();
         }
         /// <summary>
         /// The number or call being dialed is not passed here, so it has to be set on the control
@@ -243,8 +220,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallDial();
-            return ret;
+            return ocx.CallDial();
         }
         /// <summary>
         /// The number is handed over as is. An empty or null string is not rejected here, so its
@@ -256,8 +232,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallPark", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallPark( sPhoneNumber);
-            return ret;
+            return ocx.CallPark(sPhoneNumber);
         }
         /// <summary>
         /// The number comes first and the group ID second. Both are strings, so swapping them at a
@@ -269,8 +244,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallPickup", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallPickup( sPhoneNumber,  sGroupID);
-            return ret;
+            return ocx.CallPickup(sPhoneNumber, sGroupID);
         }
         /// <summary>
         /// The redirect target is passed unchanged, and the control's bool result is the only sign
@@ -282,8 +256,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallRedirect", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallRedirect( sPhoneNumber);
-            return ret;
+            return ocx.CallRedirect(sPhoneNumber);
         }
         /// <summary>
         /// This takes a number just as CallPark does. The two are separate members on the control,
@@ -295,8 +268,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallUnpark", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallUnpark( sPhoneNumber);
-            return ret;
+            return ocx.CallUnpark(sPhoneNumber);
         }
         /// <summary>
         /// The conference members take no arguments and act on conference state kept in the
@@ -308,8 +280,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceDial();
-            return ret;
+            return ocx.ConferenceDial();
         }
         /// <summary>
         /// No call handles are exchanged here; which calls swap between held and active is tracked
@@ -321,8 +292,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceSwapHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceSwapHold();
-            return ret;
+            return ocx.ConferenceSwapHold();
         }
         /// <summary>
         /// Which call joins the conference is not passed from here, so the control must already
@@ -334,8 +304,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceAddCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceAddCall();
-            return ret;
+            return ocx.ConferenceAddCall();
         }
         /// <summary>
         /// Removal acts on a call chosen inside the control, with the same no-argument shape as
@@ -347,8 +316,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ConferenceRemoveCall", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.ConferenceRemoveCall();
-            return ret;
+            return ocx.ConferenceRemoveCall();
         }
         /// <summary>
         /// The transfer members mirror the conference ones. They take no arguments and depend on
@@ -360,8 +328,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferDial", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferDial();
-            return ret;
+            return ocx.TransferDial();
         }
         public virtual bool TransferSwapHold()
         {
@@ -369,8 +336,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferSwapHold", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferSwapHold();
-            return ret;
+            return ocx.TransferSwapHold();
         }
         /// <summary>
         /// Completion relies on the consultation state built up by the earlier transfer calls on
@@ -382,8 +348,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferComplete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferComplete();
-            return ret;
+            return ocx.TransferComplete();
         }
         /// <summary>
         /// This has the same no-argument shape as TransferComplete. Whether the transfer ends as a
@@ -395,8 +360,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TransferThreeWay", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.TransferThreeWay();
-            return ret;
+            return ocx.TransferThreeWay();
         }
         /// <summary>
         /// The application string is passed through unchanged, and the control's bool reports the
@@ -408,8 +372,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CallHandOff", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.CallHandOff( sApplication);
-            return ret;
+            return ocx.CallHandOff(sApplication);
         }
         /// <summary>
         /// This is the general form of the *LogProperties family above. It takes the same three
@@ -421,8 +384,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LogProperties", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.LogProperties( title,  parentProp,  indent);
-            return ret;
+            return ocx.LogProperties(title, parentProp, indent);
         }
         /// <summary>
         /// No location value is passed; whatever the control applies comes from its own state.
@@ -433,8 +395,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetLocation", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = ocx.SetLocation();
-            return ret;
+            return ocx.SetLocation();
         }
         /// <summary>
         /// Unlike most wrappers this returns an int, not a bool, and the value is passed back
@@ -447,8 +408,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DevSpecificString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = ocx.DevSpecificString( addressID,  callHandle,  sParams);
-            return ret;
+            return ocx.DevSpecificString(addressID, callHandle, sParams);
         }
         /// <summary>
         /// This returns the control's int unchanged. feature is forwarded as given, with no range
@@ -460,8 +420,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DevSpecificFeatureString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = ocx.DevSpecificFeatureString( feature,  sParams);
-            return ret;
+            return ocx.DevSpecificFeatureString(feature, sParams);
         }
         /// <summary>
         /// There is no return value. The only effect is whatever the control does with lSetError,
@@ -473,8 +432,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FillErrorStrings", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            ocx.FillErrorStrings( lSetError);
-            return;
+            ocx.FillErrorStrings(lSetError);
         }
         /// <summary>
         /// The String* converters below each take a raw telephony code and return the control's
@@ -487,8 +445,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEERR", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEERR( iValue);
-            return ret;
+            return ocx.StringLINEERR(iValue);
         }
         public virtual string StringLINEBEARERMODE(int iValue)
         {
@@ -496,8 +453,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEBEARERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEBEARERMODE( iValue);
-            return ret;
+            return ocx.StringLINEBEARERMODE(iValue);
         }
         public virtual string StringLINETONEMODE(int iValue)
         {
@@ -505,8 +461,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETONEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINETONEMODE( iValue);
-            return ret;
+            return ocx.StringLINETONEMODE(iValue);
         }
         public virtual string StringLINEADDRCAP(int iValue)
         {
@@ -514,8 +469,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRCAP", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEADDRCAP( iValue);
-            return ret;
+            return ocx.StringLINEADDRCAP(iValue);
         }
         public virtual string StringLINECALLPARTYID(int iValue)
         {
@@ -523,8 +477,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLPARTYID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLPARTYID( iValue);
-            return ret;
+            return ocx.StringLINECALLPARTYID(iValue);
         }
         public virtual string StringLINECALLINFOSTATE(int iValue)
         {
@@ -532,8 +485,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLINFOSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLINFOSTATE( iValue);
-            return ret;
+            return ocx.StringLINECALLINFOSTATE(iValue);
         }
         public virtual string StringLINECALLSTATE(int iValue)
         {
@@ -541,8 +493,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLSTATE( iValue);
-            return ret;
+            return ocx.StringLINECALLSTATE(iValue);
         }
         /// <summary>
         /// The state comes first and the mode value second. Both are ints, so a swapped call still
@@ -555,8 +506,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLSTATEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLSTATEMODE( iState,  iValue);
-            return ret;
+            return ocx.StringLINECALLSTATEMODE(iState, iValue);
         }
         public virtual string StringLINEBUSYMODE(int iValue)
         {
@@ -564,8 +514,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEBUSYMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEBUSYMODE( iValue);
-            return ret;
+            return ocx.StringLINEBUSYMODE(iValue);
         }
         public virtual string StringLINEDIALTONEMODE(int iValue)
         {
@@ -573,8 +522,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDIALTONEMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEDIALTONEMODE( iValue);
-            return ret;
+            return ocx.StringLINEDIALTONEMODE(iValue);
         }
         public virtual string StringLINEDISCONNECTMODE(int iValue)
         {
@@ -582,8 +530,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDISCONNECTMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEDISCONNECTMODE( iValue);
-            return ret;
+            return ocx.StringLINEDISCONNECTMODE(iValue);
         }
         public virtual string StringLINESPECIALINFO(int iValue)
         {
@@ -591,8 +538,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINESPECIALINFO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINESPECIALINFO( iValue);
-            return ret;
+            return ocx.StringLINESPECIALINFO(iValue);
         }
         public virtual string StringLINECALLORIGIN(int iValue)
         {
@@ -600,8 +546,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLORIGIN", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLORIGIN( iValue);
-            return ret;
+            return ocx.StringLINECALLORIGIN(iValue);
         }
         public virtual string StringLINECALLREASON(int iValue)
         {
@@ -609,8 +554,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECALLREASON", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECALLREASON( iValue);
-            return ret;
+            return ocx.StringLINECALLREASON(iValue);
         }
         /// <summary>
         /// The media mode value is forwarded as one int. If several mode bits are set together, how
@@ -622,8 +566,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEMEDIAMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEMEDIAMODE( iValue);
-            return ret;
+            return ocx.StringLINEMEDIAMODE(iValue);
         }
         public virtual string StringLINETERMDEV(int iValue)
         {
@@ -631,8 +574,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMDEV", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINETERMDEV( iValue);
-            return ret;
+            return ocx.StringLINETERMDEV(iValue);
         }
         public virtual string StringLINETERMMODE(int iValue)
         {
@@ -640,8 +582,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINETERMMODE( iValue);
-            return ret;
+            return ocx.StringLINETERMMODE(iValue);
         }
         public virtual string StringLINETERMSHARING(int iValue)
         {
@@ -649,8 +590,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETERMSHARING", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINETERMSHARING( iValue);
-            return ret;
+            return ocx.StringLINETERMSHARING(iValue);
         }
         /// <summary>
         /// From here on the parameter is named param1 rather than iValue. The behaviour is the same
@@ -662,8 +602,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRESSSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEADDRESSSTATE( param1);
-            return ret;
+            return ocx.StringLINEADDRESSSTATE(param1);
         }
         public virtual string StringLINEREMOVEFROMCONF(int param1)
         {
@@ -671,8 +610,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEREMOVEFROMCONF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEREMOVEFROMCONF( param1);
-            return ret;
+            return ocx.StringLINEREMOVEFROMCONF(param1);
         }
         public virtual string StringLINETRANSFERMODE(int param1)
         {
@@ -680,8 +618,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETRANSFERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINETRANSFERMODE( param1);
-            return ret;
+            return ocx.StringLINETRANSFERMODE(param1);
         }
         public virtual string StringLINEPARKMODE(int param1)
         {
@@ -689,8 +626,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEPARKMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEPARKMODE( param1);
-            return ret;
+            return ocx.StringLINEPARKMODE(param1);
         }
         public virtual string StringLINEFORWARDMODE(int param1)
         {
@@ -698,8 +634,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFORWARDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEFORWARDMODE( param1);
-            return ret;
+            return ocx.StringLINEFORWARDMODE(param1);
         }
         public virtual string StringLINEADDRFEATURE(int param1)
         {
@@ -707,8 +642,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEADDRFEATURE( param1);
-            return ret;
+            return ocx.StringLINEADDRFEATURE(param1);
         }
         public virtual string StringLINEANSWERMODE(int param1)
         {
@@ -716,8 +650,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEANSWERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEANSWERMODE( param1);
-            return ret;
+            return ocx.StringLINEANSWERMODE(param1);
         }
         public virtual string StringLINECONNECTEDMODE(int param1)
         {
@@ -725,8 +658,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECONNECTEDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINECONNECTEDMODE( param1);
-            return ret;
+            return ocx.StringLINECONNECTEDMODE(param1);
         }
         public virtual string StringLINEOFFERINGMODE(int param1)
         {
@@ -734,8 +666,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEOFFERINGMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEOFFERINGMODE( param1);
-            return ret;
+            return ocx.StringLINEOFFERINGMODE(param1);
         }
         /// <summary>
         /// Device capability flags are forwarded as one int, just like the other converters; no
@@ -747,8 +678,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVCAPFLAGS", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEDEVCAPFLAGS( param1);
-            return ret;
+            return ocx.StringLINEDEVCAPFLAGS(param1);
         }
         public virtual string StringLINEDEVSTATE(int param1)
         {
@@ -756,8 +686,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEDEVSTATE( param1);
-            return ret;
+            return ocx.StringLINEDEVSTATE(param1);
         }
         public virtual string StringLINEFEATURE(int param1)
         {
@@ -765,8 +694,7 @@ namespace AxetTT37
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = ocx.StringLINEFEATURE( param1);
-            return ret;
+            return ocx.StringLINEFEATURE(param1);
         }
 
         /// <summary>
