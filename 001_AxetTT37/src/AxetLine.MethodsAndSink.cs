@@ -592,109 +592,105 @@ namespace AxetTT37
             }
             return ocx.StringLINETERMSHARING(iValue);
         }
-        /// <summary>
-        /// From here on the parameter is named param1 rather than iValue. The behaviour is the same
-        /// single-int pass-through.
-        /// </summary>
-        public virtual string StringLINEADDRESSSTATE(int param1)
+        public virtual string StringLINEADDRESSSTATE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRESSSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEADDRESSSTATE(param1);
+            return ocx.StringLINEADDRESSSTATE(iValue);
         }
-        public virtual string StringLINEREMOVEFROMCONF(int param1)
+        public virtual string StringLINEREMOVEFROMCONF(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEREMOVEFROMCONF", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEREMOVEFROMCONF(param1);
+            return ocx.StringLINEREMOVEFROMCONF(iValue);
         }
-        public virtual string StringLINETRANSFERMODE(int param1)
+        public virtual string StringLINETRANSFERMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINETRANSFERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINETRANSFERMODE(param1);
+            return ocx.StringLINETRANSFERMODE(iValue);
         }
-        public virtual string StringLINEPARKMODE(int param1)
+        public virtual string StringLINEPARKMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEPARKMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEPARKMODE(param1);
+            return ocx.StringLINEPARKMODE(iValue);
         }
-        public virtual string StringLINEFORWARDMODE(int param1)
+        public virtual string StringLINEFORWARDMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFORWARDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEFORWARDMODE(param1);
+            return ocx.StringLINEFORWARDMODE(iValue);
         }
-        public virtual string StringLINEADDRFEATURE(int param1)
+        public virtual string StringLINEADDRFEATURE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEADDRFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEADDRFEATURE(param1);
+            return ocx.StringLINEADDRFEATURE(iValue);
         }
-        public virtual string StringLINEANSWERMODE(int param1)
+        public virtual string StringLINEANSWERMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEANSWERMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEANSWERMODE(param1);
+            return ocx.StringLINEANSWERMODE(iValue);
         }
-        public virtual string StringLINECONNECTEDMODE(int param1)
+        public virtual string StringLINECONNECTEDMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINECONNECTEDMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINECONNECTEDMODE(param1);
+            return ocx.StringLINECONNECTEDMODE(iValue);
         }
-        public virtual string StringLINEOFFERINGMODE(int param1)
+        public virtual string StringLINEOFFERINGMODE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEOFFERINGMODE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEOFFERINGMODE(param1);
+            return ocx.StringLINEOFFERINGMODE(iValue);
         }
         /// <summary>
         /// Device capability flags are forwarded as one int, just like the other converters; no
         /// splitting into single flags happens here.
         /// </summary>
-        public virtual string StringLINEDEVCAPFLAGS(int param1)
+        public virtual string StringLINEDEVCAPFLAGS(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVCAPFLAGS", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEDEVCAPFLAGS(param1);
+            return ocx.StringLINEDEVCAPFLAGS(iValue);
         }
-        public virtual string StringLINEDEVSTATE(int param1)
+        public virtual string StringLINEDEVSTATE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEDEVSTATE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEDEVSTATE(param1);
+            return ocx.StringLINEDEVSTATE(iValue);
         }
-        public virtual string StringLINEFEATURE(int param1)
+        public virtual string StringLINEFEATURE(int iValue)
         {
             if (ocx == null)
             {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("StringLINEFEATURE", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ocx.StringLINEFEATURE(param1);
+            return ocx.StringLINEFEATURE(iValue);
         }
 
         /// <summary>
