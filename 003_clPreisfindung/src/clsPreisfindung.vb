@@ -177,7 +177,7 @@ Public Class clsPreisfindung
                             ' when it is higher than VK1 or than the general price. Only when no
                             ' customer rule hits are the fixed list and then the general rules
                             ' tried.
-                            If CDec(PreisKunde.VK) <> CDec(ArtikelVK1) Then
+                            If PreisKunde.VK <> ArtikelVK1 Then
                                 If bKundenZusatzRabatt Then
                                     PreisKunde.Rabatt = ArtikelZusatzRabatt
                                     PreisKunde.ZusatzRabatt = True
@@ -187,7 +187,7 @@ Public Class clsPreisfindung
                                 ' The fixed price is used only when fixed lists are enabled
                                 ' (iFestpreislisteab > 0) and the price is nonzero and differs
                                 ' from VK1. Otherwise the general rules below apply.
-                                If iFestpreislisteab > 0 And CDec(PreisDefault.VK) <> CDec(ArtikelVK1) And CDec(PreisDefault.VK) <> 0 Then
+                                If iFestpreislisteab > 0 And PreisDefault.VK <> ArtikelVK1 And PreisDefault.VK <> 0 Then
                                     Return PreisDefault
                                 Else
                                     Dim PreisOhneKunde As Preis = PreisFindungOhneKundenPreis(dMenge)
@@ -205,7 +205,7 @@ Public Class clsPreisfindung
                             End If
                         Else
                             If bKundenpreisvorrang = False And iFestpreislisteab > 0 Then
-                                If CDec(PreisDefault.VK) <> CDec(ArtikelVK1) Then
+                                If PreisDefault.VK <> ArtikelVK1 Then
                                     Return PreisDefault
                                 Else
                                     Dim PreisAllgemein As Preis = Preisfindung(dMenge)
@@ -248,22 +248,22 @@ Public Class clsPreisfindung
         ' Every rule step reports "no hit" by returning VK equal to ArtikelVK1. A real customer
         ' price that happens to equal VK1 is therefore passed over, and the next step in the order
         ' Kundenpreis, Kundenpreisliste, Kundenpreisgruppe, Kundenwarengruppe is tried.
-        If CDec(Preiskunde.VK) <> CDec(ArtikelVK1) Then
+        If Preiskunde.VK <> ArtikelVK1 Then
             Return Preiskunde
         Else
             'Kundenpreisliste
             Dim PreisListe As Preis = Kundenpreisliste(dMenge)
-            If CDec(PreisListe.VK) <> CDec(ArtikelVK1) Then
+            If PreisListe.VK <> ArtikelVK1 Then
                 Return PreisListe
             Else
                 'Kundenpreisgruppe
                 Dim PreisGruppe As Preis = Kundenpreisgruppe(dMenge)
-                If CDec(PreisGruppe.VK) <> CDec(ArtikelVK1) Then
+                If PreisGruppe.VK <> ArtikelVK1 Then
                     Return PreisGruppe
                 Else
                     'Kundenwarengruppe
                     Dim PreisWarengruppe As Preis = Kundenwarengruppenpreis(dMenge)
-                    If CDec(PreisWarengruppe.VK) <> CDec(ArtikelVK1) Then
+                    If PreisWarengruppe.VK <> ArtikelVK1 Then
                         Return PreisWarengruppe
                     Else
                         Dim keinpreis As Preis
