@@ -85,9 +85,7 @@ Public Class UConnDiag
         Dim woSqlConnection As SqlConnection
         ' The string is read only after the login fields are applied, so the connection opened
         ' below uses the current radio button choice.
-        Dim constring = CSB.ConnectionString
-
-        woSqlConnection = New SqlConnection(constring)
+        woSqlConnection = New SqlConnection(CSB.ConnectionString)
         ' Any failure, such as a wrong login or an unreachable server, only shows a message box.
         ' The database list then stays empty from the Clear above.
         Try 'fängt fehler ab, die z.B. bei Falsche Anmeldedaten auftreten
