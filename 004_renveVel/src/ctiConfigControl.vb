@@ -19,11 +19,7 @@ Public Class ctiConfigControl
     Public Sub New()
 
         ' Dieser Aufruf ist für den Designer erforderlich.
-        Try
-            InitializeComponent()
-        Catch ex As Exception
-            Throw
-        End Try
+        InitializeComponent()
 
     End Sub
 
