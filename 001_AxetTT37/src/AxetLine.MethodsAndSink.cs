@@ -10,7 +10,8 @@ namespace AxetTT37
         /// </summary>
         public virtual bool CallMonitorSilenceLogProperties(string title, string parentProp, string indent)
         {
-            // ocx is assigned only in AttachInterfaces, which swallows its own failure. A null
+            // ocx is assigned only in AttachInterfaces, which swallows its own failure (under Mono,
+            // in CreateHandle; see AxetLine.cs). A null
             // here therefore covers both a control whose handle is not yet created and one whose
             // interface cast failed. Every wrapper below repeats this guard, so the failure
             // surfaces as an InvalidActiveXStateException naming the member rather than as a
